@@ -1,0 +1,63 @@
+Partial Class MsiNetworkInstaller
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TabPage9 As System.Windows.Forms.TabPage
+    Friend WithEvents checkforupdatesButton1 As System.Windows.Forms.Button
+    Friend WithEvents WebBrowser1 As System.Windows.Forms.WebBrowser
+    Friend WithEvents Label57 As System.Windows.Forms.Label
+    Friend WithEvents infoLabel55 As System.Windows.Forms.Label
+    Friend WithEvents reggad As System.Windows.Forms.Label
+    Friend WithEvents savecompButton1 As System.Windows.Forms.Button
+    Friend WithEvents loadcompButton1 As System.Windows.Forms.Button
+    Friend WithEvents OpenFilecomputers As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents SaveFileDialog As System.Windows.Forms.FolderBrowserDialog
+    Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents Button1SaveCompsUNIN As System.Windows.Forms.Button
+    Friend WithEvents Button1LoadCompsUNIN As System.Windows.Forms.Button
+    Friend WithEvents Button1SavetoFile As System.Windows.Forms.Button
+    Friend WithEvents Button1LoadFromFile As System.Windows.Forms.Button
+    Friend WithEvents TabPage10 As System.Windows.Forms.TabPage
+    Friend WithEvents Panel13 As System.Windows.Forms.Panel
+    Friend WithEvents Panel12 As System.Windows.Forms.Panel
+    Friend WithEvents joinsaveButton1 As System.Windows.Forms.Button
+    Friend WithEvents loadjoinfileButton2 As System.Windows.Forms.Button
+    Friend WithEvents joincompomterListBox1 As System.Windows.Forms.ListBox
+    Friend WithEvents JoinButton3 As System.Windows.Forms.Button
+    Friend WithEvents Label58 As System.Windows.Forms.Label
+    Friend WithEvents JoinTextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents JoinGenerateButton4 As System.Windows.Forms.Button
+    Friend WithEvents JoinEntercmpnamesTextBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label59 As System.Windows.Forms.Label
+    Friend WithEvents GenerateCompsComboBox1 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label60 As System.Windows.Forms.Label
+    Friend WithEvents addtojoinButton5 As System.Windows.Forms.Button
+    Friend WithEvents JoinListView1 As System.Windows.Forms.ListView
+    Friend WithEvents Label61 As System.Windows.Forms.Label
+    Friend WithEvents runninJOinsListBox2 As System.Windows.Forms.ListBox
+    Friend WithEvents clerjoinlogButton6 As System.Windows.Forms.Button
+    Friend WithEvents ClearjoinButton7 As System.Windows.Forms.Button
+    Friend WithEvents domainpasswordLabel65 As System.Windows.Forms.Label
+    Friend WithEvents domainuserLabel64 As System.Windows.Forms.Label
+    Friend WithEvents Domainlabel As System.Windows.Forms.Label
+    Friend WithEvents domainpasswordTextBox4 As System.Windows.Forms.TextBox
+    Friend WithEvents domainuserTextBox3 As System.Windows.Forms.TextBox
+    Friend WithEvents domainTextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents Panel14 As System.Windows.Forms.Panel
+    Friend WithEvents Label63 As System.Windows.Forms.Label
+    Friend WithEvents Label65 As System.Windows.Forms.Label
+    Friend WithEvents Label64 As System.Windows.Forms.Label
+    Friend WithEvents Panel15 As System.Windows.Forms.Panel
+    Friend WithEvents Label66 As System.Windows.Forms.Label
+    Friend WithEvents savedomainpasswordCheckBox1 As System.Windows.Forms.CheckBox
+    Friend WithEvents savedomainuserCheckBox1 As System.Windows.Forms.CheckBox
+    Friend WithEvents savedomainCheckBox1 As System.Windows.Forms.CheckBox
+    Friend WithEvents savepassword As System.Windows.Forms.CheckBox
+    Friend WithEvents saveusername As System.Windows.Forms.CheckBox
+    Friend WithEvents SaveJoindomainButton3 As System.Windows.Forms.Button
+    Friend WithEvents NotifyIcon1 As System.Windows.Forms.NotifyIcon
+    Friend WithEvents BackgroundWorker101 As System.ComponentModel.BackgroundWorker
+    Friend WithEvents BackgroundWorker102 As System.ComponentModel.BackgroundWorker
+    Friend WithEvents BackgroundWorker103 As System.ComponentModel.BackgroundWorker
+    Friend WithEvents BackgroundWorker104 As System.ComponentModel.BackgroundWorker
+
+End Class
