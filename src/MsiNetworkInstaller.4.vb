@@ -151,7 +151,7 @@ Partial Public Class MsiNetworkInstaller
                             Dim res = donation.SaveTextToFile(1, tempfolder & "\f68dff3r3")
                         End If
                     Else
-                        File.Create(tempfolder & "\f68dff3r3")
+                        File.Create(tempfolder & "\f68dff3r3").Close()
                         FileClose()
                         donation.SaveTextToFile(1, tempfolder & "\f68dff3r3")
                     End If

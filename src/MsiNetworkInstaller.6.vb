@@ -71,10 +71,10 @@ Partial Public Class MsiNetworkInstaller
                 lvs = lvi.SubItems.Add("Joining")
 
                 'Call Class
-                joinStatus = join.a(e.Argument.ToString, domain, domainuser, domainuserpassword, _username, _password)
+                joinStatus = join.join_local_domain(e.Argument.ToString, domain, domainuser, domainuserpassword, _username, _password)
                 ' Only this exact text, including its two leading spaces, turns the row red. Any
-                ' other value from join.a turns it green, and a join never raises a balloon. If
-                ' the message in join.a changes, this literal has to change with it.
+                ' other value from join.join_local_domain turns it green, and a join never raises a balloon. If
+                ' the message in join.join_local_domain changes, this literal has to change with it.
                 If joinStatus = "  Are you having 'Use logged on user' in Connection options tab? You must enter username & password." Then
                     lvs = lvi.SubItems.Add(joinStatus)
                     lvi.ForeColor = Color.Red
