@@ -232,8 +232,9 @@ Partial Public Class MsiNetworkInstaller
         End If
         Try
             ' Status lines are found by exact text, so these strings must match the ones added in
-            ' DoWork.
-            For Each item As ListViewItem In InstalledAppsListView1.Items
+            ' DoWork. The loop runs over a copy, as Mono's item enumerator skips the line after a
+            ' removed one.
+            For Each item As ListViewItem In New ArrayList(InstalledAppsListView1.Items)
                 If item.Text = "Could not connect" Then
                     item.Remove()
                 End If
@@ -287,6 +288,40 @@ Partial Public Class MsiNetworkInstaller
         End If
         ' This runs on every tab change, so the combo box text is reset each time.
         PreconfigComboBox1.SelectedText = PreconfigComboBox1SelectedItem
+    End Sub
+
+    ''' <summary>
+    ''' "Use these settings" on the Connection options tab sets the credentials that every WMI call
+    ''' reads: the logged-on user when UseImpersonateCheckBox2 is ticked, as
+    ''' MultiInstaller_FormClosing reads the mode, otherwise the user name and password typed in.
+    ''' The two values are kept in the settings only while their save boxes are ticked.
+    ''' </summary>
+    Private Sub UseAuthButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UseAuthButton1.Click
+        Try
+            If UseImpersonateCheckBox2.Checked Then
+                _Impersonate = True
+                _username = Nothing
+                _password = Nothing
+            Else
+                _Impersonate = False
+                _username = usernameTextBox1.Text
+                _password = passwordTextBox2.Text
+            End If
+
+            If saveusername.Checked Then
+                My.Settings._username = usernameTextBox1.Text
+            Else
+                My.Settings._username = ""
+            End If
+            If savepassword.Checked Then
+                My.Settings._password = passwordTextBox2.Text
+            Else
+                My.Settings._password = ""
+            End If
+            My.Settings.Save()
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
     End Sub
 
     Private Sub MultiInstaller_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing

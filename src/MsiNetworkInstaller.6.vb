@@ -40,9 +40,7 @@ Partial Public Class MsiNetworkInstaller
             AllListViews = JoinListView1
         End If
 
-        ' One variable carries the result of join, user list, install and uninstall alike. On the
-        ' join path the install or uninstall result overwrites the join result before the colour
-        ' test below reads it.
+        ' One variable carries the result of join, user list, install and uninstall alike.
         joinStatus = Nothing
 
 
@@ -81,13 +79,10 @@ Partial Public Class MsiNetworkInstaller
 
                 Else
                     lvs = lvi.SubItems.Add(joinStatus)
-                    ' Join has no Exit Sub. After it, the row goes on to the user-list check and
-                    ' then to install or uninstall, one of which always runs. A join row therefore
-                    ' ends with six sub-items, and its last result is coloured by the "0" test
-                    ' further down.
                     lvi.ForeColor = Color.Green
                 End If
-
+                ' Leaving here stops the install and uninstall steps from running in join mode.
+                Exit Sub
 
             End If
             'Retrive users list

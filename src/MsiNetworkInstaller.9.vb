@@ -342,25 +342,23 @@ Partial Public Class MsiNetworkInstaller
         ' item needs at least four subitems, or SubItems(3) throws.
         For Each item As ListViewItem In InstalledAppsListView1.SelectedItems
 
-            ' ListViewSubItem.ToString returns "ListViewSubItem: {text}". Removing the prefix and
-            ' all braces leaves the text, but it also removes any braces that were inside the
-            ' text.
-            AppToRemove = item.SubItems(0).ToString
+            ' The sub-items' Text is read, as Mono's ListViewSubItem.ToString does not hold the text.
+            ' Removing all braces also removes any braces that were inside the text.
+            AppToRemove = item.SubItems(0).Text
             AppToRemove = AppToRemove.Replace("ListViewSubItem:", "")
             AppToRemove = AppToRemove.Replace("{", "")
             AppToRemove = AppToRemove.Replace("}", "")
             AppToRemove = Trim(AppToRemove)
 
-            version_ = item.SubItems(1).ToString
+            version_ = item.SubItems(1).Text
             version_ = version_.Replace("ListViewSubItem:", "")
             version_ = version_.Replace("{", "")
             version_ = version_.Replace("}", "")
             version_ = Trim(version_)
 
-            ' Braces are kept here. A text of "{ABC}" becomes "ListViewSubItem: {{ABC}}", then "
-            ' [ABC]", then " {ABC}", and after Trim it is "{ABC}". An unbraced text "X" comes out
-            ' as "{X}", and any "[" or "]" in the text turns into a brace.
-            removestring = item.SubItems(2).ToString
+            ' Braces are kept here, so "{ABC}" stays "{ABC}". Any "[" or "]" in the text turns into
+            ' a brace.
+            removestring = item.SubItems(2).Text
             removestring = removestring.Replace("ListViewSubItem:", "")
             removestring = removestring.Replace("{{", "[")
             removestring = removestring.Replace("}}", "]")
@@ -368,7 +366,7 @@ Partial Public Class MsiNetworkInstaller
             removestring = removestring.Replace("]", "}")
             removestring = Trim(removestring)
 
-            packagepath = item.SubItems(3).ToString
+            packagepath = item.SubItems(3).Text
             packagepath = packagepath.Replace("ListViewSubItem:", "")
             packagepath = packagepath.Replace("{", "")
             packagepath = packagepath.Replace("}", "")

@@ -27,25 +27,41 @@ Public Module Ui
         Return folder
     End Function
 
-    ''' <summary>Runs the test's body on its own STA thread, as the program's UI thread.</summary>
+    ''' <summary>
+    ''' Runs the test's body on the UI thread, one STA thread for the whole run as in the program
+    ''' (Mono's Windows Forms keeps its timers and posted calls with the thread that made them).
+    ''' The forms the body leaves open are closed after it.
+    ''' </summary>
     Public Sub OnUi(ByVal body As Action)
         Dim failure As Exception = Nothing
-        Dim thread As New Thread(Sub()
-                                     Try
-                                         body()
-                                     Catch ex As Exception
-                                         failure = ex
-                                     Finally
-                                         For Each form As Form In Application.OpenForms.Cast(Of Form).ToList
-                                             form.Dispose()
-                                         Next
-                                     End Try
-                                 End Sub)
-        thread.SetApartmentState(ApartmentState.STA)
-        thread.Start()
-        thread.Join()
+        Dim work As New Tasks.Task(Sub()
+                                       Try
+                                           body()
+                                       Catch ex As Exception
+                                           failure = ex
+                                       Finally
+                                           For Each form As Form In Application.OpenForms.Cast(Of Form).ToList
+                                               form.Dispose()
+                                           Next
+                                       End Try
+                                   End Sub)
+        SyncLock works
+            If uiThread Is Nothing Then
+                uiThread = New Thread(Sub()
+                                          For Each item As Tasks.Task In works.GetConsumingEnumerable
+                                              item.RunSynchronously()
+                                          Next
+                                      End Sub) With {.IsBackground = True}
+                uiThread.SetApartmentState(ApartmentState.STA)
+                uiThread.Start()
+            End If
+        End SyncLock
+        works.Add(work)
+        work.Wait()
         If failure IsNot Nothing Then Throw New Exception(failure.ToString, failure)
     End Sub
+    Private ReadOnly works As New Concurrent.BlockingCollection(Of Tasks.Task)
+    Private uiThread As Thread
 
     ''' <summary>
     ''' Starts the program as My.MyApplication does and shows its main window, the run counter
@@ -96,6 +112,17 @@ Public Module Ui
         timer.Dispose()
         Return text
     End Function
+
+    ''' <summary>Clicks the button as a user does: its tab shown first.</summary>
+    Public Sub Press(ByVal button As Button)
+        Dim page As Control = button.Parent
+        While page IsNot Nothing AndAlso Not TypeOf page Is TabPage
+            page = page.Parent
+        End While
+        If page IsNot Nothing Then CType(page.Parent, TabControl).SelectedTab = CType(page, TabPage)
+        Application.DoEvents()
+        button.PerformClick()
+    End Sub
 
     ''' <summary>The open form of the given type, or Nothing.</summary>
     Public Function OpenForm(Of T As Form)() As T
