@@ -86,6 +86,53 @@ Partial Public Class MsiNetworkInstaller
         End If
     End Sub
 
+    ''' <summary>
+    ''' The eight "Save to file" and "Load from file" buttons share this handler and branch on their
+    ''' Tag, which names the tab's Step Three list. Save writes that list, one computer a line, to
+    ''' the file chosen in SaveFileDialog1. Load adds each non-empty line of the file chosen in
+    ''' OpenFilecomputers to the list, trimmed as the Add button trims the typed names.
+    ''' </summary>
+    Private Sub savecompButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles savecompButton1.Click, loadcompButton1.Click, Button1SaveCompsUNIN.Click, Button1LoadCompsUNIN.Click, Button1SavetoFile.Click, Button1LoadFromFile.Click, joinsaveButton1.Click, loadjoinfileButton2.Click
+        Dim filetag As String = sender.tag.ToString
+        Dim computerList As ListBox
+        If filetag = "save" Or filetag = "load" Then
+            computerList = computerListBox2
+        ElseIf filetag = "SaveCompsUNIN" Or filetag = "LoadCompsUNIN" Then
+            computerList = UninstallcomputerListBox2ListBox1
+        ElseIf filetag = "savetofile" Or filetag = "loadfromfile" Then
+            computerList = retriveusersListBox1
+        ElseIf filetag = "savejoin" Or filetag = "loadjoinfile" Then
+            computerList = joincompomterListBox1
+        Else
+            Exit Sub
+        End If
+
+        If filetag.StartsWith("save", StringComparison.OrdinalIgnoreCase) Then
+            If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                Dim computers As String = ""
+                For Each comp In computerList.Items
+                    computers = computers & comp & vbNewLine
+                Next
+                If Not Loadfromfile.SaveTextToFile(computers, SaveFileDialog1.FileName) Then
+                    MsgBox("Could not save to " & SaveFileDialog1.FileName)
+                End If
+            End If
+        ElseIf OpenFilecomputers.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            Dim ErrInfo As String = ""
+            Dim computers As String = Loadfromfile.GetFileContents(OpenFilecomputers.FileName, ErrInfo)
+            If Not ErrInfo = "" Then
+                MsgBox(ErrInfo)
+                Exit Sub
+            End If
+            For Each s As String In computers.Split(CChar(vbLf))
+                s = Trim(s.Replace(vbCr, ""))
+                If Not s = "" Then
+                    computerList.Items.Add(s)
+                End If
+            Next
+        End If
+    End Sub
+
     Private Sub RetreiveButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RetreiveButton1.Click
         If RetreiveTextBox1.Text = "" Then
             MsgBox("Add a computer to receive applications from")
@@ -291,6 +338,21 @@ Partial Public Class MsiNetworkInstaller
     End Sub
 
     ''' <summary>
+    ''' Save on the Join tab keeps each of the three domain values whose "Save ... (Warning,
+    ''' cleartext)" box is ticked, for Form1_Load to fill in on the next start, and clears the others.
+    ''' </summary>
+    Private Sub SaveJoindomainButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveJoindomainButton3.Click
+        Try
+            My.Settings.domain = If(savedomainCheckBox1.Checked, domainTextBox1.Text, "")
+            My.Settings.domainuser = If(savedomainuserCheckBox1.Checked, domainuserTextBox3.Text, "")
+            My.Settings.domainpassword = If(savedomainpasswordCheckBox1.Checked, domainpasswordTextBox4.Text, "")
+            My.Settings.Save()
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' "Use these settings" on the Connection options tab sets the credentials that every WMI call
     ''' reads: the logged-on user when UseImpersonateCheckBox2 is ticked, as
     ''' MultiInstaller_FormClosing reads the mode, otherwise the user name and password typed in.
@@ -307,17 +369,8 @@ Partial Public Class MsiNetworkInstaller
                 _username = usernameTextBox1.Text
                 _password = passwordTextBox2.Text
             End If
-
-            If saveusername.Checked Then
-                My.Settings._username = usernameTextBox1.Text
-            Else
-                My.Settings._username = ""
-            End If
-            If savepassword.Checked Then
-                My.Settings._password = passwordTextBox2.Text
-            Else
-                My.Settings._password = ""
-            End If
+            My.Settings._username = If(saveusername.Checked, usernameTextBox1.Text, "")
+            My.Settings._password = If(savepassword.Checked, passwordTextBox2.Text, "")
             My.Settings.Save()
         Catch ex As Exception
             MsgBox(ex.Message)

@@ -22,11 +22,10 @@ Partial Public Class MsiNetworkInstaller
         ' its current text and loadMyconfigs is not called.
         If My.Settings.PreconfigAppa.Count = 0 Then
             For Each item As ListViewItem In PreconfigListView1.Items
-                ' SubItems(0).ToString returns the wrapped form "ListViewSubItem: {text}" rather
-                ' than the bare text, so the three replacements and Trim below strip it back. For
-                ' example, "ListViewSubItem: {setup.msi}" becomes "setup.msi". Every slot branch
-                ' below repeats these same steps.
-                apptoinstall = item.SubItems(0).ToString
+                ' SubItems(0).Text is the package path (Mono's ListViewSubItem.ToString does not
+                ' hold it); the three replacements and Trim below leave it as it is, but for braces
+                ' and outer spaces. Every slot branch below repeats these same steps.
+                apptoinstall = item.SubItems(0).Text
                 apptoinstall = apptoinstall.Replace("ListViewSubItem:", "")
                 apptoinstall = apptoinstall.Replace("{", "")
                 apptoinstall = apptoinstall.Replace("}", "")
@@ -48,7 +47,7 @@ Partial Public Class MsiNetworkInstaller
             loadMyconfigs(apptoinstall)
         ElseIf My.Settings.PreconfigAppb.Count = 0 Then
             For Each item As ListViewItem In PreconfigListView1.Items
-                apptoinstall = item.SubItems(0).ToString
+                apptoinstall = item.SubItems(0).Text
                 apptoinstall = apptoinstall.Replace("ListViewSubItem:", "")
                 apptoinstall = apptoinstall.Replace("{", "")
                 apptoinstall = apptoinstall.Replace("}", "")
@@ -63,7 +62,7 @@ Partial Public Class MsiNetworkInstaller
             loadMyconfigs(apptoinstall)
         ElseIf My.Settings.PreconfigAppc.Count = 0 Then
             For Each item As ListViewItem In PreconfigListView1.Items
-                apptoinstall = item.SubItems(0).ToString
+                apptoinstall = item.SubItems(0).Text
                 apptoinstall = apptoinstall.Replace("ListViewSubItem:", "")
                 apptoinstall = apptoinstall.Replace("{", "")
                 apptoinstall = apptoinstall.Replace("}", "")
@@ -78,7 +77,7 @@ Partial Public Class MsiNetworkInstaller
             loadMyconfigs(apptoinstall)
         ElseIf My.Settings.PreconfigAppd.Count = 0 Then
             For Each item As ListViewItem In PreconfigListView1.Items
-                apptoinstall = item.SubItems(0).ToString
+                apptoinstall = item.SubItems(0).Text
                 apptoinstall = apptoinstall.Replace("ListViewSubItem:", "")
                 apptoinstall = apptoinstall.Replace("{", "")
                 apptoinstall = apptoinstall.Replace("}", "")
@@ -93,7 +92,7 @@ Partial Public Class MsiNetworkInstaller
             loadMyconfigs(apptoinstall)
         ElseIf My.Settings.PreconfigAppe.Count = 0 Then
             For Each item As ListViewItem In PreconfigListView1.Items
-                apptoinstall = item.SubItems(0).ToString
+                apptoinstall = item.SubItems(0).Text
                 apptoinstall = apptoinstall.Replace("ListViewSubItem:", "")
                 apptoinstall = apptoinstall.Replace("{", "")
                 apptoinstall = apptoinstall.Replace("}", "")
@@ -108,7 +107,7 @@ Partial Public Class MsiNetworkInstaller
             loadMyconfigs(apptoinstall)
         ElseIf My.Settings.PreconfigAppf.Count = 0 Then
             For Each item As ListViewItem In PreconfigListView1.Items
-                apptoinstall = item.SubItems(0).ToString
+                apptoinstall = item.SubItems(0).Text
                 apptoinstall = apptoinstall.Replace("ListViewSubItem:", "")
                 apptoinstall = apptoinstall.Replace("{", "")
                 apptoinstall = apptoinstall.Replace("}", "")
@@ -123,7 +122,7 @@ Partial Public Class MsiNetworkInstaller
             loadMyconfigs(apptoinstall)
         ElseIf My.Settings.PreconfigAppg.Count = 0 Then
             For Each item As ListViewItem In PreconfigListView1.Items
-                apptoinstall = item.SubItems(0).ToString
+                apptoinstall = item.SubItems(0).Text
                 apptoinstall = apptoinstall.Replace("ListViewSubItem:", "")
                 apptoinstall = apptoinstall.Replace("{", "")
                 apptoinstall = apptoinstall.Replace("}", "")
@@ -138,7 +137,7 @@ Partial Public Class MsiNetworkInstaller
             loadMyconfigs(apptoinstall)
         ElseIf My.Settings.PreconfigApph.Count = 0 Then
             For Each item As ListViewItem In PreconfigListView1.Items
-                apptoinstall = item.SubItems(0).ToString
+                apptoinstall = item.SubItems(0).Text
                 apptoinstall = apptoinstall.Replace("ListViewSubItem:", "")
                 apptoinstall = apptoinstall.Replace("{", "")
                 apptoinstall = apptoinstall.Replace("}", "")
@@ -153,7 +152,7 @@ Partial Public Class MsiNetworkInstaller
             loadMyconfigs(apptoinstall)
         ElseIf My.Settings.PreconfigAppi.Count = 0 Then
             For Each item As ListViewItem In PreconfigListView1.Items
-                apptoinstall = item.SubItems(0).ToString
+                apptoinstall = item.SubItems(0).Text
                 apptoinstall = apptoinstall.Replace("ListViewSubItem:", "")
                 apptoinstall = apptoinstall.Replace("{", "")
                 apptoinstall = apptoinstall.Replace("}", "")
@@ -168,7 +167,7 @@ Partial Public Class MsiNetworkInstaller
             loadMyconfigs(apptoinstall)
         ElseIf My.Settings.PreconfigAppj.Count = 0 Then
             For Each item As ListViewItem In PreconfigListView1.Items
-                apptoinstall = item.SubItems(0).ToString
+                apptoinstall = item.SubItems(0).Text
                 apptoinstall = apptoinstall.Replace("ListViewSubItem:", "")
                 apptoinstall = apptoinstall.Replace("{", "")
                 apptoinstall = apptoinstall.Replace("}", "")

@@ -298,5 +298,25 @@ Partial Public Class MsiNetworkInstaller
 		Next
 	End Sub
 
+	''' <summary>
+	''' Empties the saved preconfig whose first entry is the selected one, so that
+	''' AddmypreconfigButton1_Click reuses its slot, then saves and reloads the list.
+	''' </summary>
+	Private Sub DeleteConfigButton2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles DeleteConfigButton2.Click
+		Try
+			Dim selectconfig As String = PreconfigComboBox1.SelectedItem.ToString
+			For Each config As System.Collections.ArrayList In {My.Settings.PreconfigAppa, My.Settings.PreconfigAppb, My.Settings.PreconfigAppc, My.Settings.PreconfigAppd, My.Settings.PreconfigAppe, My.Settings.PreconfigAppf, My.Settings.PreconfigAppg, My.Settings.PreconfigApph, My.Settings.PreconfigAppi, My.Settings.PreconfigAppj}
+				If config.Count > 0 AndAlso config(0).ToString = selectconfig Then
+					config.Clear()
+					Exit For
+				End If
+			Next
+			My.Settings.Save()
+			loadMyconfigs(Nothing)
+		Catch ex As Exception
+			MsgBox("No selected item in dropdownbox")
+		End Try
+	End Sub
+
 #End Region
 End Class

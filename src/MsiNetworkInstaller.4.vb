@@ -499,6 +499,35 @@ Partial Public Class MsiNetworkInstaller
         End Select
 
     End Sub
+
+    ''' <summary>A click on the tray icon brings the main window back, normal size and in front.</summary>
+    Private Sub NotifyIcon1_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles NotifyIcon1.MouseClick
+        Show()
+        WindowState = FormWindowState.Normal
+        Activate()
+    End Sub
+
+    ''' <summary>"Check for updates" loads the homepage again when there is a connection, as Form1_Load does.</summary>
+    Private Sub checkforupdatesButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkforupdatesButton1.Click
+        Try
+            connstat = connstatus.CheckForInternetConnection
+            If connstat Then
+                WebBrowser1.ScriptErrorsSuppressed = True
+                WebBrowser1.Navigate("garretra.wordpress.com")
+            End If
+        Catch ex As Exception
+
+        End Try
+    End Sub
+
+    ''' <summary>The donate picture opens the donation page as Expired does, the program kept running.</summary>
+    Private Sub donatePictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles donatePictureBox1.Click
+        Try
+            Process.Start(New ProcessStartInfo("https://www.paypal.com/cgi-bin/webscr?cmd=_s-xclick&hosted_button_id=YOUR_BUTTON_ID"))
+        Catch ex As Exception
+            MsgBox("Could not start a webbrowser " & ex.Message)
+        End Try
+    End Sub
 #End Region
 
 End Class

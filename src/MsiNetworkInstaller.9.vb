@@ -410,7 +410,7 @@ Partial Public Class MsiNetworkInstaller
                 If comp < addUninstallComboBox1.SelectedItem Then
                     addUninstallcomputerTextBox1.AppendText(addUninstallTextBox1.Text & comp & vbNewLine)
                 ElseIf comp = addUninstallComboBox1.SelectedItem Then
-                    addUninstallcomputerTextBox1.AppendText(addUninstallTextBox1.Text & addUninstallComboBox1.SelectedItem.ToString & vbNewLine)
+                    addUninstallcomputerTextBox1.AppendText(addUninstallTextBox1.Text & comp & vbNewLine)
                     Exit Sub
                 End If
             Next
@@ -424,7 +424,7 @@ Partial Public Class MsiNetworkInstaller
                 If comp < GenerateComboBox1.SelectedItem Then
                     addcomputerTextBox1.AppendText(GenerateComputersTextBox1.Text & comp & vbNewLine)
                 ElseIf comp = GenerateComboBox1.SelectedItem Then
-                    addcomputerTextBox1.AppendText(GenerateComputersTextBox1.Text & GenerateComboBox1.SelectedItem.ToString & vbNewLine)
+                    addcomputerTextBox1.AppendText(GenerateComputersTextBox1.Text & comp & vbNewLine)
                     Exit Sub
                 End If
             Next
@@ -439,7 +439,7 @@ Partial Public Class MsiNetworkInstaller
                 If comp < GenerateUsersComboBox1.SelectedItem Then
                     addcomputersTextBox1.AppendText(GenerateComputersUSERSTextBox1.Text & comp & vbNewLine)
                 ElseIf comp = GenerateUsersComboBox1.SelectedItem Then
-                    addcomputersTextBox1.AppendText(GenerateComputersUSERSTextBox1.Text & GenerateUsersComboBox1.SelectedItem.ToString & vbNewLine)
+                    addcomputersTextBox1.AppendText(GenerateComputersUSERSTextBox1.Text & comp & vbNewLine)
                     Exit Sub
                 End If
             Next
@@ -453,7 +453,7 @@ Partial Public Class MsiNetworkInstaller
                 If comp < GenerateCompsComboBox1.SelectedItem Then
                     JoinTextBox1.AppendText(JoinEntercmpnamesTextBox2.Text & comp & vbNewLine)
                 ElseIf comp = GenerateCompsComboBox1.SelectedItem Then
-                    JoinTextBox1.AppendText(JoinEntercmpnamesTextBox2.Text & GenerateCompsComboBox1.SelectedItem.ToString & vbNewLine)
+                    JoinTextBox1.AppendText(JoinEntercmpnamesTextBox2.Text & comp & vbNewLine)
                     Exit Sub
                 End If
             Next
