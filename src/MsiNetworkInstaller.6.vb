@@ -46,8 +46,8 @@ Partial Public Class MsiNetworkInstaller
 
         ' The item text is the computer name, and each SubItems.Add appends the next column. The
         ' columns therefore follow the order of the Add calls: "connecting", the connect result,
-        ' the action name, then the result text. Outside the join path, every branch adds exactly
-        ' four sub-items, so those rows line up.
+        ' the action name, then the result text. Every branch adds exactly four sub-items, so the
+        ' rows line up.
         lvi = AllListViews.Items.Add(e.Argument.ToString)
         'Add status to current listview
         lvs = lvi.SubItems.Add("connecting")
