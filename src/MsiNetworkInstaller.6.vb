@@ -6,7 +6,9 @@ Partial Public Class MsiNetworkInstaller
 
     ''' <summary>
     ''' Builds the result row for one computer, named by e.Argument, and runs the chosen action
-    ''' against it on the worker's thread. e.Argument must not be Nothing, because its ToString is
+    ''' against it on the worker's thread. Each change to the row and the balloon is handed to the
+    ''' form's thread through Invoke: Mono's controls break when several workers change them at once.
+    ''' e.Argument must not be Nothing, because its ToString is
     ''' called before anything else. If anything here throws, the worker ends and BackgroundWorker
     ''' passes the exception to RunWorkerCompleted in e.Error. The row then keeps only the sub-items
     ''' added up to that point.
@@ -48,9 +50,9 @@ Partial Public Class MsiNetworkInstaller
         ' columns therefore follow the order of the Add calls: "connecting", the connect result,
         ' the action name, then the result text. Every branch adds exactly four sub-items, so the
         ' rows line up.
-        lvi = AllListViews.Items.Add(e.Argument.ToString)
+        Invoke(New MethodInvoker(Sub() lvi = AllListViews.Items.Add(e.Argument.ToString)))
         'Add status to current listview
-        lvs = lvi.SubItems.Add("connecting")
+        Invoke(New MethodInvoker(Sub() lvs = lvi.SubItems.Add("connecting")))
 
         'Code to connect
 
@@ -61,12 +63,12 @@ Partial Public Class MsiNetworkInstaller
         ' ToString call throws.
         If status.ToString.Contains("Connected") Then
             'Write if connected
-            lvs = lvi.SubItems.Add("Connected")
+            Invoke(New MethodInvoker(Sub() lvs = lvi.SubItems.Add("Connected")))
 
             'Join
             If _join Then
                 'Status
-                lvs = lvi.SubItems.Add("Joining")
+                Invoke(New MethodInvoker(Sub() lvs = lvi.SubItems.Add("Joining")))
 
                 'Call Class
                 joinStatus = join.join_local_domain(e.Argument.ToString, domain, domainuser, domainuserpassword, _username, _password)
@@ -74,12 +76,12 @@ Partial Public Class MsiNetworkInstaller
                 ' other value from join.join_local_domain turns it green, and a join never raises a balloon. If
                 ' the message in join.join_local_domain changes, this literal has to change with it.
                 If joinStatus = "  Are you having 'Use logged on user' in Connection options tab? You must enter username & password." Then
-                    lvs = lvi.SubItems.Add(joinStatus)
-                    lvi.ForeColor = Color.Red
+                    Invoke(New MethodInvoker(Sub() lvs = lvi.SubItems.Add(joinStatus)))
+                    Invoke(New MethodInvoker(Sub() lvi.ForeColor = Color.Red))
 
                 Else
-                    lvs = lvi.SubItems.Add(joinStatus)
-                    lvi.ForeColor = Color.Green
+                    Invoke(New MethodInvoker(Sub() lvs = lvi.SubItems.Add(joinStatus)))
+                    Invoke(New MethodInvoker(Sub() lvi.ForeColor = Color.Green))
                 End If
                 ' Leaving here stops the install and uninstall steps from running in join mode.
                 Exit Sub
@@ -88,14 +90,14 @@ Partial Public Class MsiNetworkInstaller
             'Retrive users list
             If retriveusers Then
                 'Status
-                lvs = lvi.SubItems.Add("Fetching")
+                Invoke(New MethodInvoker(Sub() lvs = lvi.SubItems.Add("Fetching")))
 
                 'Call Class
                 joinStatus = UserListClass2.vilkenpcInstall(e.Argument.ToString, files, Parameters, _Impersonate, _username, _password)
                 'Write status
-                lvs = lvi.SubItems.Add(joinStatus)
+                Invoke(New MethodInvoker(Sub() lvs = lvi.SubItems.Add(joinStatus)))
                 'Update color
-                lvi.ForeColor = Color.Green
+                Invoke(New MethodInvoker(Sub() lvi.ForeColor = Color.Green))
 
                 ' Leaving here stops the install and uninstall steps from running in user-list
                 ' mode. The user-list result is always shown green and never raises a balloon,
@@ -109,7 +111,7 @@ Partial Public Class MsiNetworkInstaller
             'If we choose to install
             If install Then
                 'Status
-                lvs = lvi.SubItems.Add("Installing")
+                Invoke(New MethodInvoker(Sub() lvs = lvi.SubItems.Add("Installing")))
 
                 'Call Class
                 joinStatus = InstallClass2.vilkenpcInstall(e.Argument.ToString, files, Parameters, _Impersonate, _username, _password)
@@ -118,7 +120,7 @@ Partial Public Class MsiNetworkInstaller
 
 
                 'Status
-                lvs = lvi.SubItems.Add("Uninstalling")
+                Invoke(New MethodInvoker(Sub() lvs = lvi.SubItems.Add("Uninstalling")))
 
                 'Call Class
                 joinStatus = UninstallClass.vilkenpcUninstall(e.Argument.ToString, removestring, AppToRemove, version_, _Impersonate, _username, _password)
@@ -130,55 +132,59 @@ Partial Public Class MsiNetworkInstaller
                 ' "0" and "0 done" go green, while "5" or "error" go red with a balloon. A result
                 ' that starts with "05" also counts as success. joinStatus must not be Nothing
                 ' here, or StartsWith throws.
-                lvs = lvi.SubItems.Add(joinStatus)
-                lvi.ForeColor = Color.Green
+                Invoke(New MethodInvoker(Sub() lvs = lvi.SubItems.Add(joinStatus)))
+                Invoke(New MethodInvoker(Sub() lvi.ForeColor = Color.Green))
             Else
                 ' Failed results are written into the row in red first, and the balloon then
                 ' repeats the computer name together with the same result text.
-                lvs = lvi.SubItems.Add(joinStatus)
-                lvi.ForeColor = Color.Red
+                Invoke(New MethodInvoker(Sub() lvs = lvi.SubItems.Add(joinStatus)))
+                Invoke(New MethodInvoker(Sub() lvi.ForeColor = Color.Red))
 
 
-                ' Every worker shares this one NotifyIcon. A failure on another computer can
-                ' overwrite the title and text set here before the balloon shows, so the text that
-                ' appears is whichever was written last.
-                NotifyIcon1.BalloonTipTitle = "MSI Network Installer Joiner"
-                NotifyIcon1.BalloonTipText = "An error accoured on " & e.Argument & " " & joinStatus
-                NotifyIcon1.BalloonTipIcon = ToolTipIcon.Warning
-                ' The timeout is in milliseconds: 55555 ms is about 55.6 seconds, compared with
-                ' 1024 ms, about one second, for connect errors below.
-                NotifyIcon1.ShowBalloonTip(55555)
+                ' Every worker shares this one NotifyIcon. Its title, text and icon are set and the
+                ' balloon shown in one call on the form's thread, so a later failure's balloon
+                ' replaces this one.
+                Invoke(New MethodInvoker(Sub()
+                    NotifyIcon1.BalloonTipTitle = "MSI Network Installer Joiner"
+                    NotifyIcon1.BalloonTipText = "An error accoured on " & e.Argument & " " & joinStatus
+                    NotifyIcon1.BalloonTipIcon = ToolTipIcon.Warning
+                    ' The timeout is in milliseconds: 55555 ms is about 55.6 seconds, compared with
+                    ' 1024 ms, about one second, for connect errors below.
+                    NotifyIcon1.ShowBalloonTip(55555)
+                End Sub))
             End If
 
         Else
             'If Computer is not Connected.......
 
-            lvs = lvi.SubItems.Add("Connect Error")
+            Invoke(New MethodInvoker(Sub() lvs = lvi.SubItems.Add("Connect Error")))
 
             ' Connect failures keep the same four-column layout as the success rows. "Connect
             ' Error" goes in the connect column, "Failed" goes where the action name would be, and
             ' the status text goes in the result column.
-            lvs = lvi.SubItems.Add("Failed")
-            lvs = lvi.SubItems.Add(status.ToString & "")
-            lvi.ForeColor = Color.Red
+            Invoke(New MethodInvoker(Sub() lvs = lvi.SubItems.Add("Failed")))
+            Invoke(New MethodInvoker(Sub() lvs = lvi.SubItems.Add(status.ToString & "")))
+            Invoke(New MethodInvoker(Sub() lvi.ForeColor = Color.Red))
 
-            NotifyIcon1.BalloonTipTitle = "MSI Network Installer Joiner"
-            ' e.Argument is typed Object, so & converts it to its string form at run time.
-            NotifyIcon1.BalloonTipText = "An error occured while connecting to " & e.Argument & " " & status.ToString
-            NotifyIcon1.BalloonTipIcon = ToolTipIcon.Warning
-            ' The connect-failure balloon uses the same title as action failures. Only the text
-            ' and the timeout differ, so both kinds of failure can be told apart by their text
-            ' alone.
-            NotifyIcon1.ShowBalloonTip(1024)
+            Invoke(New MethodInvoker(Sub()
+                NotifyIcon1.BalloonTipTitle = "MSI Network Installer Joiner"
+                ' e.Argument is typed Object, so & converts it to its string form at run time.
+                NotifyIcon1.BalloonTipText = "An error occured while connecting to " & e.Argument & " " & status.ToString
+                NotifyIcon1.BalloonTipIcon = ToolTipIcon.Warning
+                ' The connect-failure balloon uses the same title as action failures. Only the text
+                ' and the timeout differ, so both kinds of failure can be told apart by their text
+                ' alone.
+                NotifyIcon1.ShowBalloonTip(1024)
+            End Sub))
         End If
 
     End Sub
 
     ''' <summary>
     ''' CheckForIllegalCrossThreadCalls is a process-wide static. Setting it to False here turns off
-    ''' the cross-thread check for every control in the application, not only for this worker. That
-    ''' is what lets uppdateraInterface write to the ListViews and the NotifyIcon from this pool
-    ''' thread without the debugger raising InvalidOperationException.
+    ''' the cross-thread check for every control in the application, not only for this worker.
+    ''' uppdateraInterface does not rely on it: it changes the ListViews and the NotifyIcon through
+    ''' Invoke on the form's thread.
     ''' </summary>
     Private Sub BackgroundWorker1_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         'Create the ListViewItem
@@ -189,7 +195,7 @@ Partial Public Class MsiNetworkInstaller
 
 
     ''' <summary>
-    ''' This handler is empty because progress is written straight into the ListView from DoWork.
+    ''' This handler is empty because DoWork hands its row changes to the form's thread through Invoke.
     ''' ReportProgress is never called in this file, so this event never carries row updates.
     ''' </summary>
     Private Sub BackgroundWorker1_ProgressChanged(ByVal sender As System.Object, ByVal e As ProgressChangedEventArgs) Handles BackgroundWorker1.ProgressChanged

@@ -24,9 +24,8 @@ Partial Public Class MsiNetworkInstaller
     Private Sub BackgroundWorker53_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker53.DoWork
         ' CheckForIllegalCrossThreadCalls is Shared, so this turns off the cross-thread check for
         ' every control in the process, not only this form. It also stays off after this worker
-        ' ends. It has to be set before uppdateraInterface runs, because DoWork runs on a
-        ' thread-pool thread. The check is on by default when a debugger is attached, and touching
-        ' a control from this thread would then throw InvalidOperationException.
+        ' ends. uppdateraInterface, run here on a thread-pool thread, changes the controls only
+        ' through Invoke on the form's thread.
         System.Windows.Forms.Control.CheckForIllegalCrossThreadCalls = False
         ' The index passed is always one less than the worker's own number: BackgroundWorker53
         ' passes 52 and BackgroundWorker96 passes 95. Keep that pairing when adding or renumbering

@@ -23,10 +23,8 @@ Partial Public Class MsiNetworkInstaller
     ''' </summary>
     Private Sub BackgroundWorker97_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker97.DoWork
         ' CheckForIllegalCrossThreadCalls is Shared on Control, so this assignment switches off
-        ' the cross-thread check for every control in the process, not just for this worker. It
-        ' has to run before uppdateraInterface reaches any control from this background thread.
-        ' Otherwise, when a debugger is attached, the first such access throws
-        ' InvalidOperationException.
+        ' the cross-thread check for every control in the process, not just for this worker.
+        ' uppdateraInterface reaches the controls from this background thread only through Invoke.
         Control.CheckForIllegalCrossThreadCalls = False
         ' The index passed is always one less than the worker's number: BackgroundWorker97 passes
         ' 96. A worker added later has to keep this offset, or it will share an index with its

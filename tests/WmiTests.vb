@@ -12,27 +12,36 @@ Public Class WmiTests
         Return Answer(Sub() Press(form.chooseMSIButton1), ChooseFile(form.MSIOpenFileDialog2, package))
     End Function
 
+    ''' <summary>
+    ''' Five computers at once, the unregistered copy's limit, four of them missing so that their
+    ''' balloons pile up, installed over a few times; a run that freezes is ended by the watchdog.
+    ''' </summary>
     <Fact>
     Public Sub Install_RunsOnEveryComputerAndReportsEach()
-        Computers(Pc("PCA"), Pc("PCB"))
-        OnUi(Sub()
-                 Dim form = Start()
-                 Dim package As String = SamplePackage()
-                 Assert.Null(ChooseMsi(form, package))
-                 Assert.Equal(package, form.InstallingWithAppLabel.Text)
-                 form.addcomputerTextBox1.Text = "PCA" & vbCrLf & "PCB" & vbCrLf & "GHOST"
-                 Press(form.AddComputerButton1)
-                 Assert.Null(RunJob(form, form.InstallButton2))
-
-                 For Each name As String In {"PCA", "PCB"}
-                     Assert.Equal({name, "connecting", "Connected", "Installing", "0  The installation completed successfully. Installation report on " & name}, Row(form.ProgressListView1, name))
-                     Assert.Contains("Product=Sample Tool|1.2.3|" & Code & "|" & Path.GetDirectoryName(package) & "|" & package, Computer(name))
-                 Next
-                 Assert.Equal(Color.Green, form.ProgressListView1.Items(0).ForeColor)
-                 Assert.Equal({"GHOST", "connecting", "Connect Error", "Failed", "The RPC server is unavailable. GHOST"}, Row(form.ProgressListView1, "GHOST"))
-                 Assert.Equal(0, form.runningbackgrounds.Items.Count)
-                 Assert.Equal("All processes finished", form.NotifyIcon1.BalloonTipText)
-             End Sub)
+        Computers(Pc("PCA"))
+        Dim ghosts As String() = {"GHOST1", "GHOST2", "GHOST3", "GHOST4"}
+        Using watchdog As New Threading.Timer(Sub() Environment.FailFast("Install on five computers froze"), Nothing, 180000, Threading.Timeout.Infinite)
+            OnUi(Sub()
+                     Dim form = Start()
+                     Dim package As String = SamplePackage()
+                     Assert.Null(ChooseMsi(form, package))
+                     Assert.Equal(package, form.InstallingWithAppLabel.Text)
+                     form.addcomputerTextBox1.Text = "PCA" & vbCrLf & String.Join(vbCrLf, ghosts)
+                     Press(form.AddComputerButton1)
+                     For round As Integer = 1 To 4
+                         Press(form.ClearINstalllogButton1)
+                         Assert.Null(RunJob(form, form.InstallButton2))
+                         Assert.Equal({"PCA", "connecting", "Connected", "Installing", "0  The installation completed successfully. Installation report on PCA"}, Row(form.ProgressListView1, "PCA"))
+                         For Each ghost As String In ghosts
+                             Assert.Equal({ghost, "connecting", "Connect Error", "Failed", "The RPC server is unavailable. " & ghost}, Row(form.ProgressListView1, ghost))
+                         Next
+                         Assert.All(form.ProgressListView1.Items.Cast(Of ListViewItem), Sub(i) Assert.Equal(If(i.Text = "PCA", Color.Green, Color.Red), i.ForeColor))
+                         Assert.Equal(0, form.runningbackgrounds.Items.Count)
+                     Next
+                     Assert.Contains("Product=Sample Tool|1.2.3|" & Code & "|" & Path.GetDirectoryName(package) & "|" & package, Computer("PCA"))
+                     Assert.Equal("All processes finished", form.NotifyIcon1.BalloonTipText)
+                 End Sub)
+        End Using
     End Sub
 
     <Fact>
