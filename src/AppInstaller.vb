@@ -50,9 +50,9 @@ Public Class UninstallClass
 
             ' All three Win32_Product keys must match the installed product exactly, or the object
             ' is not found. Example:
-            ' Win32_Product.IdentifyingNumber='{GUID}',Name='App',Version='1.0'. The values are
-            ' inserted as given, with no escaping.
-            Dim pathString As String = String.Format("Win32_Product.IdentifyingNumber='{0}',Name='{1}',Version='{2}'", removestring, AppToRemove, version_)
+            ' Win32_Product.IdentifyingNumber='{GUID}',Name='App',Version='1.0'. The name's
+            ' backslashes and quotes are escaped with a backslash, as in Name='Bob\'s App'.
+            Dim pathString As String = String.Format("Win32_Product.IdentifyingNumber='{0}',Name='{1}',Version='{2}'", removestring, AppToRemove.Replace("\", "\\").Replace("'", "\'"), version_)
             Dim path As New ManagementPath(pathString)
 
             ' The object is bound lazily, so a product that does not exist shows up as a
@@ -302,14 +302,15 @@ Public Class UserListClass2
             Scope.Connect()
 
             ' These are declared As Object, so the calls below are late-bound and need Option
-            ' Strict Off.
+            ' Strict Off. The query runs on the connected Scope, with its user name and password,
+            ' and finds the process named by procIDORGProperty.
             Dim process1 As Object
             Dim processList As Object, process2 As Object
-            process1 = GetObject("winmgmts:\\" & computername & "\root\cimv2")
-            processList = process1.ExecQuery("Select * from Win32_ComputerSystem")
+            process1 = New ManagementObjectSearcher(Scope, New ObjectQuery("Select * from Win32_Process Where ProcessID = " & procIDORGProperty))
+            processList = process1.Get()
 
             For Each process2 In processList
-                process2.terminate()
+                process2.InvokeMethod("Terminate", Nothing)
             Next
 
 
@@ -407,6 +408,8 @@ Public Class UserListClass2
 
 
             Next
+            search.Dispose()
+            queryCollection.Dispose()
             Return strUser
         Catch m_e As ManagementException
 

@@ -25,15 +25,14 @@ Public Class InstallClass2
             ' Connect throws when the host cannot be reached or the credentials are rejected.
             ' Either case ends in a False result below.
             scope1.Connect()
-            ' This opens a second connection through the COM moniker, separate from scope1, and
-            ' passes no user name or password.
-            Dim objWMIService As Object = GetObject("winmgmts:\\" + computername + "\root\cimv2")
+            ' The query and the terminate run on scope1, so they use its user name and password.
+            Dim objWMIService As Object = New ManagementObjectSearcher(scope1, New ObjectQuery("Select * from Win32_Process Where ProcessID = " + procIDORGProperty))
             ' The ProcessID filter matches at most one process. If none matches, the loop body
             ' never runs and the function still returns True.
-            Dim objGroups As Object = objWMIService.ExecQuery("Select * from Win32_Process Where ProcessID = " + procIDORGProperty)
+            Dim objGroups As Object = objWMIService.Get()
 
             For Each objGroup In objGroups
-                objGroup.terminate()
+                objGroup.InvokeMethod("Terminate", Nothing)
             Next
             Return True
         Catch e As ManagementException

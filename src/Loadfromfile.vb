@@ -39,12 +39,12 @@ Public Class Loadfromfile
     End Function
 
     ''' <summary>
-    ''' Function SaveTextToFile(ByVal strData As String, ByVal FullPath As String, ByVal ErrInfo As String) As Boolean
+    ''' Function SaveTextToFile(ByVal strData As String, ByVal FullPath As String, ByRef ErrInfo As String) As Boolean
     ''' 
     ''' Parameters:
     ''' ByVal strData As String   - The Text you want to save.  For example, the Text in a Textbox.
     ''' ByVal FullPath As String - The full path of the file to save the text to ( example: "c:\test.txt" )
-    ''' ByVal ErrInfo As String     - Optional parameter - will contain information about an error if an error occurs
+    ''' ByRef ErrInfo As String     - Optional parameter - will contain information about an error if an error occurs
     ''' 
     ''' Returns: True on success, else False on error.
     ''' 
@@ -52,7 +52,7 @@ Public Class Loadfromfile
     ''' </summary>
     Public Shared Function SaveTextToFile(ByVal strData As String, _
                                           ByVal FullPath As String, _
-                                          Optional ByVal ErrInfo As String = "") _
+                                          Optional ByRef ErrInfo As String = "") _
                                            As Boolean
         Dim bAns As Boolean = False
         Dim objReader As StreamWriter

@@ -20,7 +20,7 @@ Public Class encrypt
 
       Return ASCIIEncoding.ASCII.GetString(lodesCryptor.CreateDecryptor().TransformFinalBlock(dcryptbytes, 0, dcryptbytes.Length))
     Catch ex As Exception
-      Return "Cant decrypt plain text"
+      Throw New CryptographicException("Cant decrypt plain text", ex)
     Finally
       lodesCryptor.Clear()
       loMD5.Clear()

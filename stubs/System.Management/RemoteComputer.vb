@@ -90,11 +90,11 @@ Friend Class RemoteComputer
                                                  End Function).ToList
     End Function
 
-    ''' <summary>The key='value' pairs of an object path such as Win32_Product.Name='a',Version='1'.</summary>
+    ''' <summary>The key='value' pairs of an object path such as Win32_Product.Name='a\'s',Version='1' (a backslash escapes the next character).</summary>
     Public Shared Function PathKeys(ByVal objectPath As String) As Dictionary(Of String, String)
         Dim keys As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
-        For Each m As Match In Regex.Matches(objectPath, "(\w+)\s*=\s*(?:'([^']*)'|""([^""]*)"")")
-            keys(m.Groups(1).Value) = m.Groups(2).Value & m.Groups(3).Value
+        For Each m As Match In Regex.Matches(objectPath, "(\w+)\s*=\s*(?:'((?:\\.|[^'\\])*)'|""((?:\\.|[^""\\])*)"")")
+            keys(m.Groups(1).Value) = Regex.Replace(m.Groups(2).Value & m.Groups(3).Value, "\\(.)", "$1")
         Next
         Return keys
     End Function
