@@ -168,8 +168,10 @@ Partial Public Class MsiNetworkInstaller
                 confighwo = stringForMyconfig
                 Exit For
             Next
-            ' confighwo was added as an item above, so it matches an entry in the list. If every
-            ' collection was empty, it is still Nothing and no preset is selected.
+            ' The preset passed in is selected when it is listed, such as the one just saved.
+            ' Otherwise confighwo, the last one added above, is; if every collection was empty, it
+            ' is still Nothing and no preset is selected.
+            If PreconfigComboBox1selected IsNot Nothing AndAlso PreconfigComboBox1.Items.Contains(PreconfigComboBox1selected) Then confighwo = PreconfigComboBox1selected
             PreconfigComboBox1.SelectedItem = confighwo
         Catch ex As Exception
             ' The error is only shown to the user. Whatever had loaded before the failure stays in

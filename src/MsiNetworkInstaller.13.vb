@@ -87,8 +87,7 @@ Partial Public Class MsiNetworkInstaller
             Exit For
         Next
 
-        ' From PreconfigAppc on, a match fills the boxes and labels but adds nothing to
-        ' MSIFilesListView1 or ParametersListBox1.
+        ' PreconfigAppc to PreconfigAppj follow the same steps, list entries included.
         For Each selectList In My.Settings.PreconfigAppc
             If selectList = PreconfigComboBox1.SelectedItem.ToString Then
                 PreconfigComboBox1SelectedItem = selectList
@@ -103,6 +102,12 @@ Partial Public Class MsiNetworkInstaller
                     Parameters = My.Settings.PreconfigAppc.Item(1).ToString & " " & My.Settings.PreconfigAppc.Item(2).ToString & " " & My.Settings.PreconfigAppc.Item(3).ToString & " " & My.Settings.PreconfigAppc.Item(4).ToString & " " & My.Settings.PreconfigAppc.Item(5).ToString
                     InstallingWithAppLabel.Text = PreconfigComboBox1.SelectedItem.ToString & " "
                     InstallingWithLabel.Text = Parameters
+                    MSIFilesListView1.Items.Add(PreconfigComboBox1.SelectedItem.ToString & " ")
+                    ParametersListBox1.Items.Add((My.Settings.PreconfigAppc.Item(1).ToString))
+                    ParametersListBox1.Items.Add((My.Settings.PreconfigAppc.Item(2).ToString))
+                    ParametersListBox1.Items.Add((My.Settings.PreconfigAppc.Item(3).ToString))
+                    ParametersListBox1.Items.Add((My.Settings.PreconfigAppc.Item(4).ToString))
+                    ParametersListBox1.Items.Add((My.Settings.PreconfigAppc.Item(5).ToString))
                 Else
                     InstallingWithAppLabel.Text = ""
                     InstallingWithLabel.Text = ""
@@ -124,6 +129,12 @@ Partial Public Class MsiNetworkInstaller
                     Parameters = My.Settings.PreconfigAppd.Item(1).ToString & " " & My.Settings.PreconfigAppd.Item(2).ToString & " " & My.Settings.PreconfigAppd.Item(3).ToString & " " & My.Settings.PreconfigAppd.Item(4).ToString & " " & My.Settings.PreconfigAppd.Item(5).ToString
                     InstallingWithAppLabel.Text = PreconfigComboBox1.SelectedItem.ToString & " "
                     InstallingWithLabel.Text = Parameters
+                    MSIFilesListView1.Items.Add(PreconfigComboBox1.SelectedItem.ToString & " ")
+                    ParametersListBox1.Items.Add((My.Settings.PreconfigAppd.Item(1).ToString))
+                    ParametersListBox1.Items.Add((My.Settings.PreconfigAppd.Item(2).ToString))
+                    ParametersListBox1.Items.Add((My.Settings.PreconfigAppd.Item(3).ToString))
+                    ParametersListBox1.Items.Add((My.Settings.PreconfigAppd.Item(4).ToString))
+                    ParametersListBox1.Items.Add((My.Settings.PreconfigAppd.Item(5).ToString))
                 Else
                     InstallingWithAppLabel.Text = ""
                     InstallingWithLabel.Text = ""
@@ -145,6 +156,12 @@ Partial Public Class MsiNetworkInstaller
                     Parameters = My.Settings.PreconfigAppe.Item(1).ToString & " " & My.Settings.PreconfigAppe.Item(2).ToString & " " & My.Settings.PreconfigAppe.Item(3).ToString & " " & My.Settings.PreconfigAppe.Item(4).ToString & " " & My.Settings.PreconfigAppe.Item(5).ToString
                     InstallingWithAppLabel.Text = PreconfigComboBox1.SelectedItem.ToString & " "
                     InstallingWithLabel.Text = Parameters
+                    MSIFilesListView1.Items.Add(PreconfigComboBox1.SelectedItem.ToString & " ")
+                    ParametersListBox1.Items.Add((My.Settings.PreconfigAppe.Item(1).ToString))
+                    ParametersListBox1.Items.Add((My.Settings.PreconfigAppe.Item(2).ToString))
+                    ParametersListBox1.Items.Add((My.Settings.PreconfigAppe.Item(3).ToString))
+                    ParametersListBox1.Items.Add((My.Settings.PreconfigAppe.Item(4).ToString))
+                    ParametersListBox1.Items.Add((My.Settings.PreconfigAppe.Item(5).ToString))
                 Else
                     InstallingWithAppLabel.Text = ""
                     InstallingWithLabel.Text = ""
@@ -166,6 +183,12 @@ Partial Public Class MsiNetworkInstaller
                     Parameters = My.Settings.PreconfigAppf.Item(1).ToString & " " & My.Settings.PreconfigAppf.Item(2).ToString & " " & My.Settings.PreconfigAppf.Item(3).ToString & " " & My.Settings.PreconfigAppf.Item(4).ToString & " " & My.Settings.PreconfigAppf.Item(5).ToString
                     InstallingWithAppLabel.Text = PreconfigComboBox1.SelectedItem.ToString & " "
                     InstallingWithLabel.Text = Parameters
+                    MSIFilesListView1.Items.Add(PreconfigComboBox1.SelectedItem.ToString & " ")
+                    ParametersListBox1.Items.Add((My.Settings.PreconfigAppf.Item(1).ToString))
+                    ParametersListBox1.Items.Add((My.Settings.PreconfigAppf.Item(2).ToString))
+                    ParametersListBox1.Items.Add((My.Settings.PreconfigAppf.Item(3).ToString))
+                    ParametersListBox1.Items.Add((My.Settings.PreconfigAppf.Item(4).ToString))
+                    ParametersListBox1.Items.Add((My.Settings.PreconfigAppf.Item(5).ToString))
                 Else
                     InstallingWithAppLabel.Text = ""
                     InstallingWithLabel.Text = ""
@@ -187,6 +210,12 @@ Partial Public Class MsiNetworkInstaller
                     Parameters = My.Settings.PreconfigAppg.Item(1).ToString & " " & My.Settings.PreconfigAppg.Item(2).ToString & " " & My.Settings.PreconfigAppg.Item(3).ToString & " " & My.Settings.PreconfigAppg.Item(4).ToString & " " & My.Settings.PreconfigAppg.Item(5).ToString
                     InstallingWithAppLabel.Text = PreconfigComboBox1.SelectedItem.ToString & " "
                     InstallingWithLabel.Text = Parameters
+                    MSIFilesListView1.Items.Add(PreconfigComboBox1.SelectedItem.ToString & " ")
+                    ParametersListBox1.Items.Add((My.Settings.PreconfigAppg.Item(1).ToString))
+                    ParametersListBox1.Items.Add((My.Settings.PreconfigAppg.Item(2).ToString))
+                    ParametersListBox1.Items.Add((My.Settings.PreconfigAppg.Item(3).ToString))
+                    ParametersListBox1.Items.Add((My.Settings.PreconfigAppg.Item(4).ToString))
+                    ParametersListBox1.Items.Add((My.Settings.PreconfigAppg.Item(5).ToString))
                 Else
                     InstallingWithAppLabel.Text = ""
                     InstallingWithLabel.Text = ""
@@ -208,6 +237,12 @@ Partial Public Class MsiNetworkInstaller
                     Parameters = My.Settings.PreconfigApph.Item(1).ToString & " " & My.Settings.PreconfigApph.Item(2).ToString & " " & My.Settings.PreconfigApph.Item(3).ToString & " " & My.Settings.PreconfigApph.Item(4).ToString & " " & My.Settings.PreconfigApph.Item(5).ToString
                     InstallingWithAppLabel.Text = PreconfigComboBox1.SelectedItem.ToString & " "
                     InstallingWithLabel.Text = Parameters
+                    MSIFilesListView1.Items.Add(PreconfigComboBox1.SelectedItem.ToString & " ")
+                    ParametersListBox1.Items.Add((My.Settings.PreconfigApph.Item(1).ToString))
+                    ParametersListBox1.Items.Add((My.Settings.PreconfigApph.Item(2).ToString))
+                    ParametersListBox1.Items.Add((My.Settings.PreconfigApph.Item(3).ToString))
+                    ParametersListBox1.Items.Add((My.Settings.PreconfigApph.Item(4).ToString))
+                    ParametersListBox1.Items.Add((My.Settings.PreconfigApph.Item(5).ToString))
                 Else
                     InstallingWithAppLabel.Text = ""
                     InstallingWithLabel.Text = ""
@@ -229,6 +264,12 @@ Partial Public Class MsiNetworkInstaller
                     Parameters = My.Settings.PreconfigAppi.Item(1).ToString & " " & My.Settings.PreconfigAppi.Item(2).ToString & " " & My.Settings.PreconfigAppi.Item(3).ToString & " " & My.Settings.PreconfigAppi.Item(4).ToString & " " & My.Settings.PreconfigAppi.Item(5).ToString
                     InstallingWithAppLabel.Text = PreconfigComboBox1.SelectedItem.ToString & " "
                     InstallingWithLabel.Text = Parameters
+                    MSIFilesListView1.Items.Add(PreconfigComboBox1.SelectedItem.ToString & " ")
+                    ParametersListBox1.Items.Add((My.Settings.PreconfigAppi.Item(1).ToString))
+                    ParametersListBox1.Items.Add((My.Settings.PreconfigAppi.Item(2).ToString))
+                    ParametersListBox1.Items.Add((My.Settings.PreconfigAppi.Item(3).ToString))
+                    ParametersListBox1.Items.Add((My.Settings.PreconfigAppi.Item(4).ToString))
+                    ParametersListBox1.Items.Add((My.Settings.PreconfigAppi.Item(5).ToString))
                 Else
                     InstallingWithAppLabel.Text = ""
                     InstallingWithLabel.Text = ""
@@ -250,6 +291,12 @@ Partial Public Class MsiNetworkInstaller
                     Parameters = My.Settings.PreconfigAppj.Item(1).ToString & " " & My.Settings.PreconfigAppj.Item(2).ToString & " " & My.Settings.PreconfigAppj.Item(3).ToString & " " & My.Settings.PreconfigAppj.Item(4).ToString & " " & My.Settings.PreconfigAppj.Item(5).ToString
                     InstallingWithAppLabel.Text = PreconfigComboBox1.SelectedItem.ToString & " "
                     InstallingWithLabel.Text = Parameters
+                    MSIFilesListView1.Items.Add(PreconfigComboBox1.SelectedItem.ToString & " ")
+                    ParametersListBox1.Items.Add((My.Settings.PreconfigAppj.Item(1).ToString))
+                    ParametersListBox1.Items.Add((My.Settings.PreconfigAppj.Item(2).ToString))
+                    ParametersListBox1.Items.Add((My.Settings.PreconfigAppj.Item(3).ToString))
+                    ParametersListBox1.Items.Add((My.Settings.PreconfigAppj.Item(4).ToString))
+                    ParametersListBox1.Items.Add((My.Settings.PreconfigAppj.Item(5).ToString))
                 Else
                     InstallingWithAppLabel.Text = ""
                     InstallingWithLabel.Text = ""

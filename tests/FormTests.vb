@@ -108,10 +108,16 @@ Public Class FormTests
                  Assert.Equal({second}, form.PreconfigComboBox1.Items.Cast(Of String).ToArray)
                  add(first, "R")
                  Assert.Equal("R0=1", MySettings.Default.PreconfigAppa(1))
+                 Assert.Equal(first, form.PreconfigComboBox1.SelectedItem)
+                 Assert.Equal("R1=1", form.PreconfigSavesTextBox2.Text)
+                 Dim third As String = SamplePackage()
+                 add(third, "S")
+                 Assert.Equal(third & " ", form.MSIFilesListView1.Items.Cast(Of ListViewItem).Last.Text)
+                 Assert.Equal({"S0=1", "S1=1", "S2=1", "S3=1", "S4=1"}, Items(form.ParametersListBox1).Skip(form.ParametersListBox1.Items.Count - 5))
                  form.Close()
 
                  MySettings.Default.Reload()
-                 Assert.Equal({first, second}, Start().PreconfigComboBox1.Items.Cast(Of String).ToArray)
+                 Assert.Equal({first, second, third}, Start().PreconfigComboBox1.Items.Cast(Of String).ToArray)
              End Sub)
     End Sub
 
