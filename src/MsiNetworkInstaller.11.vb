@@ -23,12 +23,10 @@ Partial Public Class MsiNetworkInstaller
         If My.Settings.PreconfigAppa.Count = 0 Then
             For Each item As ListViewItem In PreconfigListView1.Items
                 ' SubItems(0).Text is the package path (Mono's ListViewSubItem.ToString does not
-                ' hold it); the three replacements and Trim below leave it as it is, but for braces
-                ' and outer spaces. Every slot branch below repeats these same steps.
+                ' hold it); the replacement and Trim below leave it as it is, braces included, but
+                ' for outer spaces. Every slot branch below repeats these same steps.
                 apptoinstall = item.SubItems(0).Text
                 apptoinstall = apptoinstall.Replace("ListViewSubItem:", "")
-                apptoinstall = apptoinstall.Replace("{", "")
-                apptoinstall = apptoinstall.Replace("}", "")
                 apptoinstall = Trim(apptoinstall)
                 My.Settings.PreconfigAppa.Add(apptoinstall.ToString)
             Next
@@ -49,8 +47,6 @@ Partial Public Class MsiNetworkInstaller
             For Each item As ListViewItem In PreconfigListView1.Items
                 apptoinstall = item.SubItems(0).Text
                 apptoinstall = apptoinstall.Replace("ListViewSubItem:", "")
-                apptoinstall = apptoinstall.Replace("{", "")
-                apptoinstall = apptoinstall.Replace("}", "")
                 apptoinstall = Trim(apptoinstall)
                 My.Settings.PreconfigAppb.Add(apptoinstall.ToString)
             Next
@@ -64,8 +60,6 @@ Partial Public Class MsiNetworkInstaller
             For Each item As ListViewItem In PreconfigListView1.Items
                 apptoinstall = item.SubItems(0).Text
                 apptoinstall = apptoinstall.Replace("ListViewSubItem:", "")
-                apptoinstall = apptoinstall.Replace("{", "")
-                apptoinstall = apptoinstall.Replace("}", "")
                 apptoinstall = Trim(apptoinstall)
                 My.Settings.PreconfigAppc.Add(apptoinstall.ToString)
             Next
@@ -79,8 +73,6 @@ Partial Public Class MsiNetworkInstaller
             For Each item As ListViewItem In PreconfigListView1.Items
                 apptoinstall = item.SubItems(0).Text
                 apptoinstall = apptoinstall.Replace("ListViewSubItem:", "")
-                apptoinstall = apptoinstall.Replace("{", "")
-                apptoinstall = apptoinstall.Replace("}", "")
                 apptoinstall = Trim(apptoinstall)
                 My.Settings.PreconfigAppd.Add(apptoinstall.ToString)
             Next
@@ -94,8 +86,6 @@ Partial Public Class MsiNetworkInstaller
             For Each item As ListViewItem In PreconfigListView1.Items
                 apptoinstall = item.SubItems(0).Text
                 apptoinstall = apptoinstall.Replace("ListViewSubItem:", "")
-                apptoinstall = apptoinstall.Replace("{", "")
-                apptoinstall = apptoinstall.Replace("}", "")
                 apptoinstall = Trim(apptoinstall)
                 My.Settings.PreconfigAppe.Add(apptoinstall.ToString)
             Next
@@ -109,8 +99,6 @@ Partial Public Class MsiNetworkInstaller
             For Each item As ListViewItem In PreconfigListView1.Items
                 apptoinstall = item.SubItems(0).Text
                 apptoinstall = apptoinstall.Replace("ListViewSubItem:", "")
-                apptoinstall = apptoinstall.Replace("{", "")
-                apptoinstall = apptoinstall.Replace("}", "")
                 apptoinstall = Trim(apptoinstall)
                 My.Settings.PreconfigAppf.Add(apptoinstall.ToString)
             Next
@@ -124,8 +112,6 @@ Partial Public Class MsiNetworkInstaller
             For Each item As ListViewItem In PreconfigListView1.Items
                 apptoinstall = item.SubItems(0).Text
                 apptoinstall = apptoinstall.Replace("ListViewSubItem:", "")
-                apptoinstall = apptoinstall.Replace("{", "")
-                apptoinstall = apptoinstall.Replace("}", "")
                 apptoinstall = Trim(apptoinstall)
                 My.Settings.PreconfigAppg.Add(apptoinstall.ToString)
             Next
@@ -139,8 +125,6 @@ Partial Public Class MsiNetworkInstaller
             For Each item As ListViewItem In PreconfigListView1.Items
                 apptoinstall = item.SubItems(0).Text
                 apptoinstall = apptoinstall.Replace("ListViewSubItem:", "")
-                apptoinstall = apptoinstall.Replace("{", "")
-                apptoinstall = apptoinstall.Replace("}", "")
                 apptoinstall = Trim(apptoinstall)
                 My.Settings.PreconfigApph.Add(apptoinstall.ToString)
             Next
@@ -154,8 +138,6 @@ Partial Public Class MsiNetworkInstaller
             For Each item As ListViewItem In PreconfigListView1.Items
                 apptoinstall = item.SubItems(0).Text
                 apptoinstall = apptoinstall.Replace("ListViewSubItem:", "")
-                apptoinstall = apptoinstall.Replace("{", "")
-                apptoinstall = apptoinstall.Replace("}", "")
                 apptoinstall = Trim(apptoinstall)
                 My.Settings.PreconfigAppi.Add(apptoinstall.ToString)
             Next
@@ -169,8 +151,6 @@ Partial Public Class MsiNetworkInstaller
             For Each item As ListViewItem In PreconfigListView1.Items
                 apptoinstall = item.SubItems(0).Text
                 apptoinstall = apptoinstall.Replace("ListViewSubItem:", "")
-                apptoinstall = apptoinstall.Replace("{", "")
-                apptoinstall = apptoinstall.Replace("}", "")
                 apptoinstall = Trim(apptoinstall)
                 My.Settings.PreconfigAppj.Add(apptoinstall.ToString)
             Next
