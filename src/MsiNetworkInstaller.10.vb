@@ -34,7 +34,6 @@ Partial Public Class MsiNetworkInstaller
             Else
                 MsgBox("Add at least one computer")
             End If
-            UninstallButton3.Enabled = True
         ElseIf btntag = "Install" Then
             If addcomputerTextBox1.Lines.Count <> 0 Then
                 Dim delimiter As Char() = {CChar(System.Environment.NewLine)}
@@ -63,7 +62,7 @@ Partial Public Class MsiNetworkInstaller
                         retriveusersListBox1.Items.Add(s)
                     End If
                 Next
-                InstallButton2.Enabled = True
+                retriveusersButton1.Enabled = True
             Else
                 MsgBox("Add at least one computer")
             End If
@@ -79,7 +78,7 @@ Partial Public Class MsiNetworkInstaller
                         joincompomterListBox1.Items.Add(s)
                     End If
                 Next
-                InstallButton2.Enabled = True
+                JoinButton3.Enabled = True
             Else
                 MsgBox("Add at least one computer join")
             End If
@@ -151,7 +150,7 @@ Partial Public Class MsiNetworkInstaller
         ' The flag is reset on every run, so RunWorkerCompleted reports a connect failure only for
         ' this run.
         CancelInstalledAppsBackgroundWorker41 = False
-        Dim ListViewItem1 = InstalledAppsListView1.Items.Add("Connecting, please wait...")
+        Dim ListViewItem1 As ListViewItem = Invoke(New Func(Of ListViewItem)(Function() InstalledAppsListView1.Items.Add("Connecting, please wait...")))
         Dim Connection As New ConnectionOptions
         Try
             If InstalledAppsBackgroundWorker41.CancellationPending Then
@@ -173,19 +172,19 @@ Partial Public Class MsiNetworkInstaller
             Dim Scope As New ManagementScope("\\" & Trim(RetreiveTextBox1.Text) & "\root\CIMV2", Connection)
             Try
                 Scope.Connect()
-                Dim ListViewItemC = InstalledAppsListView1.Items.Add("Connected")
-                ListViewItemC.ForeColor = Color.Green
+                Dim ListViewItemC As ListViewItem = Invoke(New Func(Of ListViewItem)(Function() InstalledAppsListView1.Items.Add("Connected")))
+                Invoke(New MethodInvoker(Sub() ListViewItemC.ForeColor = Color.Green))
             Catch Ex As ManagementException
-                Dim ListViewItemF = InstalledAppsListView1.Items.Add(Ex.Message)
-                ListViewItemF.ForeColor = Color.Red
+                Dim ListViewItemF As ListViewItem = Invoke(New Func(Of ListViewItem)(Function() InstalledAppsListView1.Items.Add(Ex.Message)))
+                Invoke(New MethodInvoker(Sub() ListViewItemF.ForeColor = Color.Red))
                 ' On a failed connect this requests cancellation so the check after the Try exits
                 ' before querying. The flag tells RunWorkerCompleted to show "Could not connect".
                 InstalledAppsBackgroundWorker41.CancelAsync()
                 CancelInstalledAppsBackgroundWorker41 = True
                 e.Cancel = True
             Catch ex As Exception
-                Dim ListViewItemF = InstalledAppsListView1.Items.Add(ex.Message)
-                ListViewItemF.ForeColor = Color.Red
+                Dim ListViewItemF As ListViewItem = Invoke(New Func(Of ListViewItem)(Function() InstalledAppsListView1.Items.Add(ex.Message)))
+                Invoke(New MethodInvoker(Sub() ListViewItemF.ForeColor = Color.Red))
                 InstalledAppsBackgroundWorker41.CancelAsync()
                 CancelInstalledAppsBackgroundWorker41 = True
                 e.Cancel = True
@@ -203,8 +202,8 @@ Partial Public Class MsiNetworkInstaller
                 Getting.Dispose()
                 Exit Sub
             End If
-            Dim ListViewItemWait = InstalledAppsListView1.Items.Add("Fetching data, please wait...")
-            ListViewItemWait.ForeColor = Color.DarkGreen
+            Dim ListViewItemWait As ListViewItem = Invoke(New Func(Of ListViewItem)(Function() InstalledAppsListView1.Items.Add("Fetching data, please wait...")))
+            Invoke(New MethodInvoker(Sub() ListViewItemWait.ForeColor = Color.DarkGreen))
             Dim Mo As ManagementBaseObject
             For Each Mo In Getting
                 ' Cancellation is checked once per product, so a cancel takes effect between rows.
@@ -225,36 +224,38 @@ Partial Public Class MsiNetworkInstaller
                 ' InstallSource and LocalPackage. A failure also turns the "Fetching data" line
                 ' red.
                 Try
-                    ListViewItem = InstalledAppsListView1.Items.Add(Mo.GetPropertyValue("Name"))
+                    ListViewItem = Invoke(New Func(Of ListViewItem)(Function() InstalledAppsListView1.Items.Add(Mo.GetPropertyValue("Name"))))
                 Catch ex As Exception
-                    ListViewItem = InstalledAppsListView1.Items.Add("Failed getting name")
-                    ListViewItemWait.ForeColor = Color.Red
+                    ListViewItem = Invoke(New Func(Of ListViewItem)(Function() InstalledAppsListView1.Items.Add("Failed getting name")))
+                    Invoke(New MethodInvoker(Sub() ListViewItemWait.ForeColor = Color.Red))
                 End Try
                 Try
-                    SubItemVersion = ListViewItem.SubItems.Add(Mo.GetPropertyValue("Version"))
+                    SubItemVersion = Invoke(New Func(Of ListViewItem.ListViewSubItem)(Function() ListViewItem.SubItems.Add(Mo.GetPropertyValue("Version"))))
                 Catch ex As Exception
-                    SubItemVersion = ListViewItem.SubItems.Add("Failed getting Version")
-                    ListViewItemWait.ForeColor = Color.Red
+                    SubItemVersion = Invoke(New Func(Of ListViewItem.ListViewSubItem)(Function() ListViewItem.SubItems.Add("Failed getting Version")))
+                    Invoke(New MethodInvoker(Sub() ListViewItemWait.ForeColor = Color.Red))
                 End Try
                 Try
-                    SubItemIdentifyingNumber = ListViewItem.SubItems.Add(Mo.GetPropertyValue("IdentifyingNumber"))
+                    SubItemIdentifyingNumber = Invoke(New Func(Of ListViewItem.ListViewSubItem)(Function() ListViewItem.SubItems.Add(Mo.GetPropertyValue("IdentifyingNumber"))))
                 Catch ex As Exception
-                    SubItemIdentifyingNumber = ListViewItem.SubItems.Add("Failed getting IdentifyingNumber")
-                    ListViewItemWait.ForeColor = Color.Red
+                    SubItemIdentifyingNumber = Invoke(New Func(Of ListViewItem.ListViewSubItem)(Function() ListViewItem.SubItems.Add("Failed getting IdentifyingNumber")))
+                    Invoke(New MethodInvoker(Sub() ListViewItemWait.ForeColor = Color.Red))
                 End Try
                 Try
-                    SubItemInstallSource = ListViewItem.SubItems.Add(Mo.GetPropertyValue("InstallSource"))
+                    SubItemInstallSource = Invoke(New Func(Of ListViewItem.ListViewSubItem)(Function() ListViewItem.SubItems.Add(Mo.GetPropertyValue("InstallSource"))))
                 Catch ex As Exception
-                    SubItemInstallSource = ListViewItem.SubItems.Add("Failed getting InstallSource")
-                    ListViewItemWait.ForeColor = Color.Red
+                    SubItemInstallSource = Invoke(New Func(Of ListViewItem.ListViewSubItem)(Function() ListViewItem.SubItems.Add("Failed getting InstallSource")))
+                    Invoke(New MethodInvoker(Sub() ListViewItemWait.ForeColor = Color.Red))
                 End Try
                 Try
-                    SubItemLocalPackage = ListViewItem.SubItems.Add(Mo.GetPropertyValue("LocalPackage"))
+                    SubItemLocalPackage = Invoke(New Func(Of ListViewItem.ListViewSubItem)(Function() ListViewItem.SubItems.Add(Mo.GetPropertyValue("LocalPackage"))))
                 Catch ex As Exception
-                    SubItemLocalPackage = ListViewItem.SubItems.Add("Failed getting LocalPackage")
-                    ListViewItemWait.ForeColor = Color.Red
+                    SubItemLocalPackage = Invoke(New Func(Of ListViewItem.ListViewSubItem)(Function() ListViewItem.SubItems.Add("Failed getting LocalPackage")))
+                    Invoke(New MethodInvoker(Sub() ListViewItemWait.ForeColor = Color.Red))
                 End Try
             Next
+            Search.Dispose()
+            Getting.Dispose()
         Catch ex As Exception
             MsgBox("Failed at: " & "InstalledAppsBackgroundWorker41" & ex.Message)
         End Try

@@ -104,7 +104,7 @@ Partial Public Class MsiNetworkInstaller
 
         If MSIOpenFileDialog2.ShowDialog() = Windows.Forms.DialogResult.OK Then
 
-            My.Settings.MsiFilePath = CStr(MSIOpenFileDialog2.InitialDirectory)
+            My.Settings.MsiFilePath = IO.Path.GetDirectoryName(MSIOpenFileDialog2.FileName)
             My.Settings.Save()
 
             Dim val As String = sender.tag.ToString
@@ -131,8 +131,13 @@ Partial Public Class MsiNetworkInstaller
                 Next
             End If
         Else
-            ' On cancel the ready message is cleared for either button.
+            ' On cancel the ready message is cleared for either button. The manual button's
+            ' package, whose list was emptied above, is no longer chosen.
             InstallReadyForparametersLabel40.Text = ""
+            If tagText = "PreConfigManuell" Then
+                InstallingWithAppLabel.Text = ""
+                AddComputerButton1.Enabled = False
+            End If
         End If
     End Sub
 

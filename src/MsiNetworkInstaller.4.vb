@@ -417,13 +417,8 @@ Partial Public Class MsiNetworkInstaller
                 Else
 
                     For Each msi As ListViewItem In MSIFilesListView1.Items
-                        ' ListViewItem.ToString returns "ListViewItem: {text}". That prefix is 14
-                        ' characters, so Mid from 15 keeps "{text}", and the braces are then
-                        ' stripped. For example, "ListViewItem: {C:\a.msi}" becomes "C:\a.msi".
-                        ' Braces that are part of the file path itself are removed as well.
-                        files = Mid(msi.ToString, 15)
-                        files = files.Replace("{", "")
-                        files = files.Replace("}", "")
+                        ' The item's text is the package path as chosen, braces and all.
+                        files = msi.Text
                         For Each comp In computerListBox2.Items
                             startbackgroundworkers(comp)
                         Next

@@ -36,6 +36,7 @@ Partial Public Class MsiNetworkInstaller
         End If
 
         Try
+            Dim listed As Integer = RunningBackgroundslistview.Items.Count
             ' IsBusy stays True from RunWorkerAsync until that worker's job has finished. A worker
             ' that passes this test therefore accepts RunWorkerAsync, while calling it on a busy
             ' one would throw InvalidOperationException. Every branch repeats the same four steps
@@ -842,6 +843,9 @@ Partial Public Class MsiNetworkInstaller
                 myServerName = computer
                 BackgroundWorker150.RunWorkerAsync(myServerName)
             End If
+            ' The worker started above is the last one listed. It reads its package only after its
+            ' first Invoke, which waits for this thread, so the entry is there by then.
+            If RunningBackgroundslistview.Items.Count > listed Then workerfiles(RunningBackgroundslistview.Items(listed)) = files
         Catch ex As Exception
             ' Any exception from the list update, the ToString step or RunWorkerAsync ends up
             ' here. The computer is then not started and the caller gets no exception. The message

@@ -9,9 +9,9 @@ Partial Public Class MsiNetworkInstaller
     ''' against it on the worker's thread. Each change to the row and the balloon is handed to the
     ''' form's thread through Invoke: Mono's controls break when several workers change them at once.
     ''' e.Argument must not be Nothing, because its ToString is
-    ''' called before anything else. If anything here throws, the worker ends and BackgroundWorker
-    ''' passes the exception to RunWorkerCompleted in e.Error. The row then keeps only the sub-items
-    ''' added up to that point.
+    ''' called before anything else. An exception after the row is made puts its message in the row
+    ''' in red; one before that ends the worker, and BackgroundWorker passes it to
+    ''' RunWorkerCompleted in e.Error.
     ''' </summary>
     Private Sub uppdateraInterface(ByVal e As System.ComponentModel.DoWorkEventArgs, ByVal removeat As Integer)
 
@@ -54,129 +54,136 @@ Partial Public Class MsiNetworkInstaller
         'Add status to current listview
         Invoke(New MethodInvoker(Sub() lvs = lvi.SubItems.Add("connecting")))
 
-        'Code to connect
+        Try
+            'Code to connect
 
-        status = ConnWMIClass.vilkenpc(e.Argument.ToString, _Impersonate, _username, _password)
-        ' Any status that contains "Connected" anywhere counts as connected, and the match is
-        ' case-sensitive. Every other text, including an empty string, is treated as a failed
-        ' connection and shown in the row and in a balloon. status must not be Nothing, or the
-        ' ToString call throws.
-        If status.ToString.Contains("Connected") Then
-            'Write if connected
-            Invoke(New MethodInvoker(Sub() lvs = lvi.SubItems.Add("Connected")))
+            status = ConnWMIClass.vilkenpc(e.Argument.ToString, _Impersonate, _username, _password)
+            ' Any status that contains "Connected" anywhere counts as connected, and the match is
+            ' case-sensitive. Every other text, including an empty string, is treated as a failed
+            ' connection and shown in the row and in a balloon. status must not be Nothing, or the
+            ' ToString call throws.
+            If status.ToString.Contains("Connected") Then
+                'Write if connected
+                Invoke(New MethodInvoker(Sub() lvs = lvi.SubItems.Add("Connected")))
 
-            'Join
-            If _join Then
-                'Status
-                Invoke(New MethodInvoker(Sub() lvs = lvi.SubItems.Add("Joining")))
+                'Join
+                If _join Then
+                    'Status
+                    Invoke(New MethodInvoker(Sub() lvs = lvi.SubItems.Add("Joining")))
 
-                'Call Class
-                joinStatus = join.join_local_domain(e.Argument.ToString, domain, domainuser, domainuserpassword, _username, _password)
-                ' Only this exact text, including its two leading spaces, turns the row red. Any
-                ' other value from join.join_local_domain turns it green, and a join never raises a balloon. If
-                ' the message in join.join_local_domain changes, this literal has to change with it.
-                If joinStatus = "  Are you having 'Use logged on user' in Connection options tab? You must enter username & password." Then
+                    'Call Class
+                    joinStatus = join.join_local_domain(e.Argument.ToString, domain, domainuser, domainuserpassword, _username, _password)
+                    ' Only this exact text, including its two leading spaces, turns the row red. Any
+                    ' other value from join.join_local_domain turns it green, and a join never raises a balloon. If
+                    ' the message in join.join_local_domain changes, this literal has to change with it.
+                    If joinStatus = "  Are you having 'Use logged on user' in Connection options tab? You must enter username & password." Then
+                        Invoke(New MethodInvoker(Sub() lvs = lvi.SubItems.Add(joinStatus)))
+                        Invoke(New MethodInvoker(Sub() lvi.ForeColor = Color.Red))
+
+                    Else
+                        Invoke(New MethodInvoker(Sub() lvs = lvi.SubItems.Add(joinStatus)))
+                        Invoke(New MethodInvoker(Sub() lvi.ForeColor = Color.Green))
+                    End If
+                    ' Leaving here stops the install and uninstall steps from running in join mode.
+                    Exit Sub
+
+                End If
+                'Retrive users list
+                If retriveusers Then
+                    'Status
+                    Invoke(New MethodInvoker(Sub() lvs = lvi.SubItems.Add("Fetching")))
+
+                    'Call Class
+                    joinStatus = UserListClass2.vilkenpcInstall(e.Argument.ToString, files, Parameters, _Impersonate, _username, _password)
+                    'Write status
+                    Invoke(New MethodInvoker(Sub() lvs = lvi.SubItems.Add(joinStatus)))
+                    'Update color
+                    Invoke(New MethodInvoker(Sub() lvi.ForeColor = Color.Green))
+
+                    ' Leaving here stops the install and uninstall steps from running in user-list
+                    ' mode. The user-list result is always shown green and never raises a balloon,
+                    ' whatever text it holds.
+                    Exit Sub
+                End If
+
+
+                'If Install is choosen
+
+                'If we choose to install
+                If install Then
+                    'Status
+                    Invoke(New MethodInvoker(Sub() lvs = lvi.SubItems.Add("Installing")))
+
+                    'Call Class
+                    joinStatus = InstallClass2.vilkenpcInstall(e.Argument.ToString, workerfiles("BackgroundWorker" & removeat + 1), Parameters, _Impersonate, _username, _password)
+
+                ElseIf Not install Then
+
+
+                    'Status
+                    Invoke(New MethodInvoker(Sub() lvs = lvi.SubItems.Add("Uninstalling")))
+
+                    'Call Class
+                    joinStatus = UninstallClass.vilkenpcUninstall(e.Argument.ToString, removestring, AppToRemove, version_, _Impersonate, _username, _password)
+
+                End If
+                'Write status
+                If joinStatus.StartsWith("0") Then
+                    ' The test above treats any result that starts with "0" as success. For example,
+                    ' "0" and "0 done" go green, while "5" or "error" go red with a balloon. A result
+                    ' that starts with "05" also counts as success. joinStatus must not be Nothing
+                    ' here, or StartsWith throws.
+                    Invoke(New MethodInvoker(Sub() lvs = lvi.SubItems.Add(joinStatus)))
+                    Invoke(New MethodInvoker(Sub() lvi.ForeColor = Color.Green))
+                Else
+                    ' Failed results are written into the row in red first, and the balloon then
+                    ' repeats the computer name together with the same result text.
                     Invoke(New MethodInvoker(Sub() lvs = lvi.SubItems.Add(joinStatus)))
                     Invoke(New MethodInvoker(Sub() lvi.ForeColor = Color.Red))
 
-                Else
-                    Invoke(New MethodInvoker(Sub() lvs = lvi.SubItems.Add(joinStatus)))
-                    Invoke(New MethodInvoker(Sub() lvi.ForeColor = Color.Green))
+
+                    ' Every worker shares this one NotifyIcon. Its title, text and icon are set and the
+                    ' balloon shown in one call on the form's thread, so a later failure's balloon
+                    ' replaces this one.
+                    Invoke(New MethodInvoker(Sub()
+                        NotifyIcon1.BalloonTipTitle = "MSI Network Installer Joiner"
+                        NotifyIcon1.BalloonTipText = "An error accoured on " & e.Argument & " " & joinStatus
+                        NotifyIcon1.BalloonTipIcon = ToolTipIcon.Warning
+                        ' The timeout is in milliseconds: 55555 ms is about 55.6 seconds, compared with
+                        ' 1024 ms, about one second, for connect errors below.
+                        NotifyIcon1.ShowBalloonTip(55555)
+                    End Sub))
                 End If
-                ' Leaving here stops the install and uninstall steps from running in join mode.
-                Exit Sub
 
-            End If
-            'Retrive users list
-            If retriveusers Then
-                'Status
-                Invoke(New MethodInvoker(Sub() lvs = lvi.SubItems.Add("Fetching")))
-
-                'Call Class
-                joinStatus = UserListClass2.vilkenpcInstall(e.Argument.ToString, files, Parameters, _Impersonate, _username, _password)
-                'Write status
-                Invoke(New MethodInvoker(Sub() lvs = lvi.SubItems.Add(joinStatus)))
-                'Update color
-                Invoke(New MethodInvoker(Sub() lvi.ForeColor = Color.Green))
-
-                ' Leaving here stops the install and uninstall steps from running in user-list
-                ' mode. The user-list result is always shown green and never raises a balloon,
-                ' whatever text it holds.
-                Exit Sub
-            End If
-
-
-            'If Install is choosen
-
-            'If we choose to install
-            If install Then
-                'Status
-                Invoke(New MethodInvoker(Sub() lvs = lvi.SubItems.Add("Installing")))
-
-                'Call Class
-                joinStatus = InstallClass2.vilkenpcInstall(e.Argument.ToString, files, Parameters, _Impersonate, _username, _password)
-
-            ElseIf Not install Then
-
-
-                'Status
-                Invoke(New MethodInvoker(Sub() lvs = lvi.SubItems.Add("Uninstalling")))
-
-                'Call Class
-                joinStatus = UninstallClass.vilkenpcUninstall(e.Argument.ToString, removestring, AppToRemove, version_, _Impersonate, _username, _password)
-
-            End If
-            'Write status
-            If joinStatus.StartsWith("0") Then
-                ' The test above treats any result that starts with "0" as success. For example,
-                ' "0" and "0 done" go green, while "5" or "error" go red with a balloon. A result
-                ' that starts with "05" also counts as success. joinStatus must not be Nothing
-                ' here, or StartsWith throws.
-                Invoke(New MethodInvoker(Sub() lvs = lvi.SubItems.Add(joinStatus)))
-                Invoke(New MethodInvoker(Sub() lvi.ForeColor = Color.Green))
             Else
-                ' Failed results are written into the row in red first, and the balloon then
-                ' repeats the computer name together with the same result text.
-                Invoke(New MethodInvoker(Sub() lvs = lvi.SubItems.Add(joinStatus)))
+                'If Computer is not Connected.......
+
+                Invoke(New MethodInvoker(Sub() lvs = lvi.SubItems.Add("Connect Error")))
+
+                ' Connect failures keep the same four-column layout as the success rows. "Connect
+                ' Error" goes in the connect column, "Failed" goes where the action name would be, and
+                ' the status text goes in the result column.
+                Invoke(New MethodInvoker(Sub() lvs = lvi.SubItems.Add("Failed")))
+                Invoke(New MethodInvoker(Sub() lvs = lvi.SubItems.Add(status.ToString & "")))
                 Invoke(New MethodInvoker(Sub() lvi.ForeColor = Color.Red))
 
-
-                ' Every worker shares this one NotifyIcon. Its title, text and icon are set and the
-                ' balloon shown in one call on the form's thread, so a later failure's balloon
-                ' replaces this one.
                 Invoke(New MethodInvoker(Sub()
                     NotifyIcon1.BalloonTipTitle = "MSI Network Installer Joiner"
-                    NotifyIcon1.BalloonTipText = "An error accoured on " & e.Argument & " " & joinStatus
+                    ' e.Argument is typed Object, so & converts it to its string form at run time.
+                    NotifyIcon1.BalloonTipText = "An error occured while connecting to " & e.Argument & " " & status.ToString
                     NotifyIcon1.BalloonTipIcon = ToolTipIcon.Warning
-                    ' The timeout is in milliseconds: 55555 ms is about 55.6 seconds, compared with
-                    ' 1024 ms, about one second, for connect errors below.
-                    NotifyIcon1.ShowBalloonTip(55555)
+                    ' The connect-failure balloon uses the same title as action failures. Only the text
+                    ' and the timeout differ, so both kinds of failure can be told apart by their text
+                    ' alone.
+                    NotifyIcon1.ShowBalloonTip(1024)
                 End Sub))
             End If
-
-        Else
-            'If Computer is not Connected.......
-
-            Invoke(New MethodInvoker(Sub() lvs = lvi.SubItems.Add("Connect Error")))
-
-            ' Connect failures keep the same four-column layout as the success rows. "Connect
-            ' Error" goes in the connect column, "Failed" goes where the action name would be, and
-            ' the status text goes in the result column.
-            Invoke(New MethodInvoker(Sub() lvs = lvi.SubItems.Add("Failed")))
-            Invoke(New MethodInvoker(Sub() lvs = lvi.SubItems.Add(status.ToString & "")))
+        Catch ex As Exception
+            ' A failure that the called class does not turn into text ends the row with its
+            ' message in red, in place of the result.
+            Invoke(New MethodInvoker(Sub() lvs = lvi.SubItems.Add(ex.Message)))
             Invoke(New MethodInvoker(Sub() lvi.ForeColor = Color.Red))
-
-            Invoke(New MethodInvoker(Sub()
-                NotifyIcon1.BalloonTipTitle = "MSI Network Installer Joiner"
-                ' e.Argument is typed Object, so & converts it to its string form at run time.
-                NotifyIcon1.BalloonTipText = "An error occured while connecting to " & e.Argument & " " & status.ToString
-                NotifyIcon1.BalloonTipIcon = ToolTipIcon.Warning
-                ' The connect-failure balloon uses the same title as action failures. Only the text
-                ' and the timeout differ, so both kinds of failure can be told apart by their text
-                ' alone.
-                NotifyIcon1.ShowBalloonTip(1024)
-            End Sub))
-        End If
+        End Try
 
     End Sub
 

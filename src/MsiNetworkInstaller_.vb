@@ -130,6 +130,9 @@ Partial Public Class MsiNetworkInstaller
     Private _count2 As Integer
     Dim myServerName As String
     Private files As String
+    ' The package each worker installs, under the worker's name, so that a later package in the
+    ' list does not replace that of a worker started before it.
+    Private workerfiles As New Dictionary(Of String, String)
     ''' <summary>
     ''' This is an instance field, so each form instance has its own scope, independent of the
     ''' Shared scopes field.

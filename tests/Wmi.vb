@@ -26,16 +26,28 @@ Public Module Wmi
     Public Function SamplePackage() As String
         If package Is Nothing Then
             package = Path.Combine(NewFolder(), "Sample.msi")
-            Dim wixl As New ProcessStartInfo("wixl", "-o """ & package & """ Sample.wxs") With {.UseShellExecute = False, .WorkingDirectory = AppDomain.CurrentDomain.BaseDirectory}
-            Using build As Process = Process.Start(wixl)
-                build.WaitForExit()
-                Assert.Equal(0, build.ExitCode)
-            End Using
+            Build("Sample.wxs", package)
         End If
         Dim copy As String = Path.Combine(NewFolder(), "Sample.msi")
         File.Copy(package, copy)
         Return copy
     End Function
+
+    ''' <summary>Other Tool, Sample.wxs with a product code of its own, built into the folder.</summary>
+    Public Function OtherPackage(ByVal folder As String) As String
+        Dim source As String = Path.Combine(folder, "Other.wxs")
+        File.WriteAllText(source, File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Sample.wxs")).Replace("7C11}", "7C22}").Replace("Sample Tool", "Other Tool"))
+        Build(source, Path.Combine(folder, "Other.msi"))
+        Return Path.Combine(folder, "Other.msi")
+    End Function
+
+    Private Sub Build(ByVal source As String, ByVal msi As String)
+        Dim wixl As New ProcessStartInfo("wixl", "-o """ & msi & """ """ & source & """") With {.UseShellExecute = False, .WorkingDirectory = AppDomain.CurrentDomain.BaseDirectory}
+        Using build As Process = Process.Start(wixl)
+            build.WaitForExit()
+            Assert.Equal(0, build.ExitCode)
+        End Using
+    End Sub
 
     ''' <summary>Answers the file dialog with the file name, as typed in its box before OK.</summary>
     Public Function ChooseFile(ByVal dialog As FileDialog, ByVal fileName As String) As Func(Of Form, Boolean)

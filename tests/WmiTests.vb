@@ -44,6 +44,29 @@ Public Class WmiTests
         End Using
     End Sub
 
+    ''' <summary>A package picked by hand from a folder named with braces, and a preset's package left in the list.</summary>
+    <Fact>
+    Public Sub Install_OfTwoListedPackages_PutsEachOnTheComputer()
+        Computers(Pc("PCA"))
+        OnUi(Sub()
+                 Dim form = Start()
+                 Dim other As String = OtherPackage(Directory.CreateDirectory(Path.Combine(NewFolder(), "{5E6F7A8B}")).FullName)
+                 Dim package As String = SamplePackage()
+                 ChooseMsi(form, other)
+                 Answer(Sub() Press(form.PreConfigMSIButton2), ChooseFile(form.MSIOpenFileDialog2, package))
+                 form.UsepreconfigCheckBox1.Checked = True
+                 Press(form.AddmypreconfigButton1)
+                 form.UsepreconfigCheckBox1.Checked = False
+                 form.addcomputerTextBox1.Text = "PCA"
+                 Press(form.AddComputerButton1)
+                 Assert.Null(RunJob(form, form.InstallButton2))
+                 Assert.Equal(2, form.ProgressListView1.Items.Count)
+                 Assert.All(form.ProgressListView1.Items.Cast(Of ListViewItem), Sub(i) Assert.Equal(Color.Green, i.ForeColor))
+                 Assert.Contains("Product=Other Tool|1.2.3|{3D5C9A40-7F1E-4B6A-9C21-5E8F0A6B7C22}|" & Path.GetDirectoryName(other) & "|" & other, Computer("PCA"))
+                 Assert.Contains("Product=Sample Tool|1.2.3|" & Code & "|" & Path.GetDirectoryName(package) & "|" & package, Computer("PCA"))
+             End Sub)
+    End Sub
+
     <Fact>
     Public Sub Install_OfAPackageThatIsGone_Gives1619InRed()
         Computers(Pc("PCA"))
@@ -64,7 +87,8 @@ Public Class WmiTests
 
     <Fact>
     Public Sub InstalledApplications_ListsEveryProductOrSaysCouldNotConnect()
-        Computers(Pc("PCA", "Product=Lab Notes|2.4|{AAAA}|\\server\apps\|C:\Windows\Installer\1.msi", "Product=Sample Tool|1.2.3|" & Code & "|C:\p\|C:\p\s.msi"))
+        Computers(Pc("PCA", "Product=Lab Notes|2.4|{AAAA}|\\server\apps\|C:\Windows\Installer\1.msi", "Product=Sample Tool|1.2.3|" & Code & "|C:\p\|C:\p\s.msi"),
+                  Pc("PCB", Enumerable.Range(1, 2000).Select(Function(n) "Product=App " & n & "|1.0|{" & n & "}|C:\p\|C:\p\" & n & ".msi").ToArray))
         OnUi(Sub()
                  Dim form = Start()
                  form.RetreiveTextBox1.Text = "PCA"
@@ -80,6 +104,12 @@ Public Class WmiTests
                  Dim texts = form.InstalledAppsListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray
                  Assert.Contains("The RPC server is unavailable.", texts)
                  Assert.Contains("Could not connect", texts)
+
+                 Press(form.ClearApplications)
+                 form.RetreiveTextBox1.Text = "PCB"
+                 Press(form.RetreiveButton1)
+                 Pump(Function() form.RetreiveButton1.Enabled)
+                 Assert.Equal(2000, form.InstalledAppsListView1.Items.Count)
              End Sub)
     End Sub
 
