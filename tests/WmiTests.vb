@@ -64,6 +64,8 @@ Public Class WmiTests
                  Assert.All(form.ProgressListView1.Items.Cast(Of ListViewItem), Sub(i) Assert.Equal(Color.Green, i.ForeColor))
                  Assert.Contains("Product=Other Tool|1.2.3|{3D5C9A40-7F1E-4B6A-9C21-5E8F0A6B7C22}|" & Path.GetDirectoryName(other) & "|" & other, Computer("PCA"))
                  Assert.Contains("Product=Sample Tool|1.2.3|" & Code & "|" & Path.GetDirectoryName(package) & "|" & package, Computer("PCA"))
+                 form.TabControl1.SelectedTab = form.TabPage4
+                 Press(form.DeleteConfigButton2)
              End Sub)
     End Sub
 
