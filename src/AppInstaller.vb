@@ -46,7 +46,6 @@ Public Class UninstallClass
             Catch ex As ManagementException
                 Return ex.Message
             End Try
-            Dim query As New ObjectGetOptions
 
             ' All three Win32_Product keys must match the installed product exactly, or the object
             ' is not found. Example:
@@ -333,7 +332,6 @@ Public Class UserListClass2
     Shared Function vilkenpcInstall(ByVal computername As String, ByVal filename As String, ByVal parameters As String, ByVal _Impersonate As Boolean, ByVal _username As String, ByVal _password As String)
         Try
             Dim q As New ObjectQuery
-            Dim mo As New ManagementObject
             ' This is the same connection setup as the uninstall and follows the same credential
             ' rule.
             ConnOptions = New ConnectionOptions

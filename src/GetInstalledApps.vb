@@ -25,10 +25,10 @@ Public Class GetInstalledApps
                 ' Each row holds Name, Version, IdentifyingNumber, InstallSource and LocalPackage
                 ' in that order, so the list view columns must match.
                 Dim row As ListViewItem = MsiNetworkInstaller.InstalledAppsListView1.Items.Add(m.GetPropertyValue("Name"))
-                Dim item As ListViewItem.ListViewSubItem = row.SubItems.Add(m.GetPropertyValue("Version"))
-                Dim item2 As ListViewItem.ListViewSubItem = row.SubItems.Add(m.GetPropertyValue("IdentifyingNumber"))
-                Dim item3 As ListViewItem.ListViewSubItem = row.SubItems.Add(m.GetPropertyValue("InstallSource"))
-                Dim item4 As ListViewItem.ListViewSubItem = row.SubItems.Add(m.GetPropertyValue("LocalPackage"))
+                row.SubItems.Add(m.GetPropertyValue("Version"))
+                row.SubItems.Add(m.GetPropertyValue("IdentifyingNumber"))
+                row.SubItems.Add(m.GetPropertyValue("InstallSource"))
+                row.SubItems.Add(m.GetPropertyValue("LocalPackage"))
 
             Next
 

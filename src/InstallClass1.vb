@@ -12,7 +12,6 @@ Public Class InstallClass1
             Dim msgTitle As String
             Dim band As String = Nothing
             Dim result As String
-            Dim scope As New ManagementScope()
 
             Dim options As System.Management.ConnectionOptions
             Dim connectionScope As System.Management.ManagementScope

@@ -13,7 +13,6 @@ Module Module1
 
         Dim Options As New ConnectionOptions
         Dim query As New ObjectQuery
-        Dim entryPoint As New ManagementObject
 
         Try
             Dim ComputerName As String

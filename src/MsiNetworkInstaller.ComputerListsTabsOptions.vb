@@ -150,7 +150,7 @@ Partial Public Class MsiNetworkInstaller
         ' The flag is reset on every run, so RunWorkerCompleted reports a connect failure only for
         ' this run.
         CancelInstalledAppsBackgroundWorker41 = False
-        Dim ListViewItem1 As ListViewItem = Invoke(New Func(Of ListViewItem)(Function() InstalledAppsListView1.Items.Add("Connecting, please wait...")))
+        Invoke(New MethodInvoker(Sub() InstalledAppsListView1.Items.Add("Connecting, please wait...")))
         Dim Connection As New ConnectionOptions
         Try
             If InstalledAppsBackgroundWorker41.CancellationPending Then
