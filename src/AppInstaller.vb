@@ -329,7 +329,7 @@ Public Class UserListClass2
     ''' Reports who is logged on. If rebootcheck is True, it restarts a computer that has nobody
     ''' logged on.
     ''' </summary>
-    Shared Function vilkenpcInstall(ByVal computername As String, ByVal filename As String, ByVal parameters As String, ByVal _Impersonate As Boolean, ByVal _username As String, ByVal _password As String)
+    Shared Function vilkenpcLoggedOnUser(ByVal computername As String, ByVal filename As String, ByVal parameters As String, ByVal _Impersonate As Boolean, ByVal _username As String, ByVal _password As String)
         Try
             Dim q As New ObjectQuery
             ' This is the same connection setup as the uninstall and follows the same credential

@@ -7,8 +7,8 @@ Public Class InstallClass2
     ''' No return type is declared, so the Boolean result comes back as Object.
     ''' </summary>
     Public Shared Function deleteprocess(ByVal computername As String, ByVal _Impersonate As Boolean, ByVal _username As String, ByVal _password As String)
-        Dim _iswork As New ConnectionOptions
-        With _iswork
+        Dim cnct_options As New ConnectionOptions
+        With cnct_options
             ' WMI refuses a user name and password on a connection to the local computer, so the
             ' impersonation branch is the one that works for the local machine.
             If (_Impersonate = False) Then
@@ -19,8 +19,8 @@ Public Class InstallClass2
             End If
         End With
         ' Privileges are enabled so the remote call can use any that the connecting account holds.
-        _iswork.EnablePrivileges = True
-        Dim scope1 As New ManagementScope("\\" + computername + "\root\CIMV2", _iswork)
+        cnct_options.EnablePrivileges = True
+        Dim scope1 As New ManagementScope("\\" + computername + "\root\CIMV2", cnct_options)
         Try
             ' Connect throws when the host cannot be reached or the credentials are rejected.
             ' Either case ends in a False result below.

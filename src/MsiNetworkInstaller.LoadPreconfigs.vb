@@ -22,7 +22,7 @@ Partial Public Class MsiNetworkInstaller
     ''' through "e" into the boxes.
     ''' </summary>
     Private Sub loadMyconfigs(ByVal PreconfigComboBox1selected As String)
-        Dim confighwo As String = Nothing
+        Dim lastconfig As String = Nothing
         ' The list and boxes are cleared first, so calling this again does not add each name a
         ' second time.
         PreconfigComboBox1.Items.Clear()
@@ -38,7 +38,7 @@ Partial Public Class MsiNetworkInstaller
         ' reselection never runs.
         Try
             ' Each loop reads at most one pass because of Exit For, so only element 0 is ever
-            ' compared. An empty collection adds nothing and leaves the boxes and confighwo
+            ' compared. An empty collection adds nothing and leaves the boxes and lastconfig
             ' unchanged.
             For Each datacount In My.Settings.PreconfigAppa
                 Dim stringForMyconfig As Object = datacount
@@ -55,7 +55,7 @@ Partial Public Class MsiNetworkInstaller
                 PreconfigSavesTextBox3.Text = My.Settings.PreconfigAppa(3).ToString
                 PreconfigSavesTextBox4.Text = My.Settings.PreconfigAppa(4).ToString
                 PreconfigSavesTextBox5.Text = My.Settings.PreconfigAppa(5).ToString
-                confighwo = stringForMyconfig
+                lastconfig = stringForMyconfig
                 Exit For
             Next
             ' The nine loops that follow repeat the same steps for collections b to j, in a fixed
@@ -69,7 +69,7 @@ Partial Public Class MsiNetworkInstaller
                 PreconfigSavesTextBox3.Text = My.Settings.PreconfigAppb(3).ToString
                 PreconfigSavesTextBox4.Text = My.Settings.PreconfigAppb(4).ToString
                 PreconfigSavesTextBox5.Text = My.Settings.PreconfigAppb(5).ToString
-                confighwo = stringForMyconfig
+                lastconfig = stringForMyconfig
                 Exit For
             Next
             For Each datacount In My.Settings.PreconfigAppc
@@ -81,7 +81,7 @@ Partial Public Class MsiNetworkInstaller
                 PreconfigSavesTextBox3.Text = My.Settings.PreconfigAppc(3).ToString
                 PreconfigSavesTextBox4.Text = My.Settings.PreconfigAppc(4).ToString
                 PreconfigSavesTextBox5.Text = My.Settings.PreconfigAppc(5).ToString
-                confighwo = stringForMyconfig
+                lastconfig = stringForMyconfig
                 Exit For
             Next
             For Each datacount In My.Settings.PreconfigAppd
@@ -93,7 +93,7 @@ Partial Public Class MsiNetworkInstaller
                 PreconfigSavesTextBox3.Text = My.Settings.PreconfigAppd(3).ToString
                 PreconfigSavesTextBox4.Text = My.Settings.PreconfigAppd(4).ToString
                 PreconfigSavesTextBox5.Text = My.Settings.PreconfigAppd(5).ToString
-                confighwo = stringForMyconfig
+                lastconfig = stringForMyconfig
                 Exit For
             Next
             For Each datacount In My.Settings.PreconfigAppe
@@ -105,7 +105,7 @@ Partial Public Class MsiNetworkInstaller
                 PreconfigSavesTextBox3.Text = My.Settings.PreconfigAppe(3).ToString
                 PreconfigSavesTextBox4.Text = My.Settings.PreconfigAppe(4).ToString
                 PreconfigSavesTextBox5.Text = My.Settings.PreconfigAppe(5).ToString
-                confighwo = stringForMyconfig
+                lastconfig = stringForMyconfig
                 Exit For
             Next
             For Each datacount In My.Settings.PreconfigAppf
@@ -117,7 +117,7 @@ Partial Public Class MsiNetworkInstaller
                 PreconfigSavesTextBox3.Text = My.Settings.PreconfigAppf(3).ToString
                 PreconfigSavesTextBox4.Text = My.Settings.PreconfigAppf(4).ToString
                 PreconfigSavesTextBox5.Text = My.Settings.PreconfigAppf(5).ToString
-                confighwo = stringForMyconfig
+                lastconfig = stringForMyconfig
                 Exit For
             Next
             For Each datacount In My.Settings.PreconfigAppg
@@ -129,7 +129,7 @@ Partial Public Class MsiNetworkInstaller
                 PreconfigSavesTextBox3.Text = My.Settings.PreconfigAppg(3).ToString
                 PreconfigSavesTextBox4.Text = My.Settings.PreconfigAppg(4).ToString
                 PreconfigSavesTextBox5.Text = My.Settings.PreconfigAppg(5).ToString
-                confighwo = stringForMyconfig
+                lastconfig = stringForMyconfig
                 Exit For
             Next
             For Each datacount In My.Settings.PreconfigApph
@@ -141,7 +141,7 @@ Partial Public Class MsiNetworkInstaller
                 PreconfigSavesTextBox3.Text = My.Settings.PreconfigApph(3).ToString
                 PreconfigSavesTextBox4.Text = My.Settings.PreconfigApph(4).ToString
                 PreconfigSavesTextBox5.Text = My.Settings.PreconfigApph(5).ToString
-                confighwo = stringForMyconfig
+                lastconfig = stringForMyconfig
                 Exit For
             Next
             For Each datacount In My.Settings.PreconfigAppi
@@ -153,7 +153,7 @@ Partial Public Class MsiNetworkInstaller
                 PreconfigSavesTextBox3.Text = My.Settings.PreconfigAppi(3).ToString
                 PreconfigSavesTextBox4.Text = My.Settings.PreconfigAppi(4).ToString
                 PreconfigSavesTextBox5.Text = My.Settings.PreconfigAppi(5).ToString
-                confighwo = stringForMyconfig
+                lastconfig = stringForMyconfig
                 Exit For
             Next
             For Each datacount In My.Settings.PreconfigAppj
@@ -165,14 +165,14 @@ Partial Public Class MsiNetworkInstaller
                 PreconfigSavesTextBox3.Text = My.Settings.PreconfigAppj(3).ToString
                 PreconfigSavesTextBox4.Text = My.Settings.PreconfigAppj(4).ToString
                 PreconfigSavesTextBox5.Text = My.Settings.PreconfigAppj(5).ToString
-                confighwo = stringForMyconfig
+                lastconfig = stringForMyconfig
                 Exit For
             Next
             ' The preset passed in is selected when it is listed, such as the one just saved.
-            ' Otherwise confighwo, the last one added above, is; if every collection was empty, it
+            ' Otherwise lastconfig, the last one added above, is; if every collection was empty, it
             ' is still Nothing and no preset is selected.
-            If PreconfigComboBox1selected IsNot Nothing AndAlso PreconfigComboBox1.Items.Contains(PreconfigComboBox1selected) Then confighwo = PreconfigComboBox1selected
-            PreconfigComboBox1.SelectedItem = confighwo
+            If PreconfigComboBox1selected IsNot Nothing AndAlso PreconfigComboBox1.Items.Contains(PreconfigComboBox1selected) Then lastconfig = PreconfigComboBox1selected
+            PreconfigComboBox1.SelectedItem = lastconfig
         Catch ex As Exception
             ' The error is only shown to the user. Whatever had loaded before the failure stays in
             ' the list and the boxes.

@@ -22,7 +22,7 @@ Partial Public Class MsiNetworkInstaller
         Dim lvi As ListViewItem
         Dim lvs As ListViewItem.ListViewSubItem
         Dim AllListViews As New ListView
-        Dim joinStatus As String
+        Dim actionStatus As String
 
         'Fill the speceific listview
         If install Then
@@ -43,7 +43,7 @@ Partial Public Class MsiNetworkInstaller
         End If
 
         ' One variable carries the result of join, user list, install and uninstall alike.
-        joinStatus = Nothing
+        actionStatus = Nothing
 
 
         ' The item text is the computer name, and each SubItems.Add appends the next column. The
@@ -72,16 +72,16 @@ Partial Public Class MsiNetworkInstaller
                     Invoke(New MethodInvoker(Sub() lvs = lvi.SubItems.Add("Joining")))
 
                     'Call Class
-                    joinStatus = join.join_local_domain(e.Argument.ToString, domain, domainuser, domainuserpassword, _username, _password)
+                    actionStatus = join.join_local_domain(e.Argument.ToString, domain, domainuser, domainuserpassword, _username, _password)
                     ' Only this exact text, including its two leading spaces, turns the row red. Any
                     ' other value from join.join_local_domain turns it green, and a join never raises a balloon. If
                     ' the message in join.join_local_domain changes, this literal has to change with it.
-                    If joinStatus = "  Are you having 'Use logged on user' in Connection options tab? You must enter username & password." Then
-                        Invoke(New MethodInvoker(Sub() lvs = lvi.SubItems.Add(joinStatus)))
+                    If actionStatus = "  Are you having 'Use logged on user' in Connection options tab? You must enter username & password." Then
+                        Invoke(New MethodInvoker(Sub() lvs = lvi.SubItems.Add(actionStatus)))
                         Invoke(New MethodInvoker(Sub() lvi.ForeColor = Color.Red))
 
                     Else
-                        Invoke(New MethodInvoker(Sub() lvs = lvi.SubItems.Add(joinStatus)))
+                        Invoke(New MethodInvoker(Sub() lvs = lvi.SubItems.Add(actionStatus)))
                         Invoke(New MethodInvoker(Sub() lvi.ForeColor = Color.Green))
                     End If
                     ' Leaving here stops the install and uninstall steps from running in join mode.
@@ -94,9 +94,9 @@ Partial Public Class MsiNetworkInstaller
                     Invoke(New MethodInvoker(Sub() lvs = lvi.SubItems.Add("Fetching")))
 
                     'Call Class
-                    joinStatus = UserListClass2.vilkenpcInstall(e.Argument.ToString, files, Parameters, _Impersonate, _username, _password)
+                    actionStatus = UserListClass2.vilkenpcLoggedOnUser(e.Argument.ToString, files, Parameters, _Impersonate, _username, _password)
                     'Write status
-                    Invoke(New MethodInvoker(Sub() lvs = lvi.SubItems.Add(joinStatus)))
+                    Invoke(New MethodInvoker(Sub() lvs = lvi.SubItems.Add(actionStatus)))
                     'Update color
                     Invoke(New MethodInvoker(Sub() lvi.ForeColor = Color.Green))
 
@@ -115,7 +115,7 @@ Partial Public Class MsiNetworkInstaller
                     Invoke(New MethodInvoker(Sub() lvs = lvi.SubItems.Add("Installing")))
 
                     'Call Class
-                    joinStatus = InstallClass2.vilkenpcInstall(e.Argument.ToString, workerfiles("BackgroundWorker" & removeat + 1), Parameters, _Impersonate, _username, _password)
+                    actionStatus = InstallClass2.vilkenpcInstall(e.Argument.ToString, workerfiles("BackgroundWorker" & removeat + 1), Parameters, _Impersonate, _username, _password)
 
                 ElseIf Not install Then
 
@@ -124,21 +124,21 @@ Partial Public Class MsiNetworkInstaller
                     Invoke(New MethodInvoker(Sub() lvs = lvi.SubItems.Add("Uninstalling")))
 
                     'Call Class
-                    joinStatus = UninstallClass.vilkenpcUninstall(e.Argument.ToString, removestring, AppToRemove, version_, _Impersonate, _username, _password)
+                    actionStatus = UninstallClass.vilkenpcUninstall(e.Argument.ToString, removestring, AppToRemove, version_, _Impersonate, _username, _password)
 
                 End If
                 'Write status
-                If joinStatus.StartsWith("0") Then
+                If actionStatus.StartsWith("0") Then
                     ' The test above treats any result that starts with "0" as success. For example,
                     ' "0" and "0 done" go green, while "5" or "error" go red with a balloon. A result
-                    ' that starts with "05" also counts as success. joinStatus must not be Nothing
+                    ' that starts with "05" also counts as success. actionStatus must not be Nothing
                     ' here, or StartsWith throws.
-                    Invoke(New MethodInvoker(Sub() lvs = lvi.SubItems.Add(joinStatus)))
+                    Invoke(New MethodInvoker(Sub() lvs = lvi.SubItems.Add(actionStatus)))
                     Invoke(New MethodInvoker(Sub() lvi.ForeColor = Color.Green))
                 Else
                     ' Failed results are written into the row in red first, and the balloon then
                     ' repeats the computer name together with the same result text.
-                    Invoke(New MethodInvoker(Sub() lvs = lvi.SubItems.Add(joinStatus)))
+                    Invoke(New MethodInvoker(Sub() lvs = lvi.SubItems.Add(actionStatus)))
                     Invoke(New MethodInvoker(Sub() lvi.ForeColor = Color.Red))
 
 
@@ -147,7 +147,7 @@ Partial Public Class MsiNetworkInstaller
                     ' replaces this one.
                     Invoke(New MethodInvoker(Sub()
                         NotifyIcon1.BalloonTipTitle = "MSI Network Installer Joiner"
-                        NotifyIcon1.BalloonTipText = "An error accoured on " & e.Argument & " " & joinStatus
+                        NotifyIcon1.BalloonTipText = "An error accoured on " & e.Argument & " " & actionStatus
                         NotifyIcon1.BalloonTipIcon = ToolTipIcon.Warning
                         ' The timeout is in milliseconds: 55555 ms is about 55.6 seconds, compared with
                         ' 1024 ms, about one second, for connect errors below.
