@@ -107,12 +107,10 @@ Partial Public Class MsiNetworkInstaller
             My.Settings.MsiFilePath = IO.Path.GetDirectoryName(MSIOpenFileDialog2.FileName)
             My.Settings.Save()
 
-            Dim val As String = sender.tag.ToString
-
-            If val = "PreConfigManuell" Then
+            If tagText = "PreConfigManuell" Then
 
                 For Each file In Me.MSIOpenFileDialog2.FileNames
-                    MSIFilesListView1.Items.Add(file.ToString)
+                    MSIFilesListView1.Items.Add(file)
 
                     ' If more than one file were listed, the label would end up showing the last
                     ' one.
@@ -125,9 +123,9 @@ Partial Public Class MsiNetworkInstaller
                 ' file leaves the button as it was.
                 AddComputerButton1.Enabled = True
 
-            ElseIf val = "PreConfig" Then
+            ElseIf tagText = "PreConfig" Then
                 For Each preconfigfile In Me.MSIOpenFileDialog2.FileNames
-                    PreconfigListView1.Items.Add(preconfigfile.ToString)
+                    PreconfigListView1.Items.Add(preconfigfile)
                 Next
             End If
         Else

@@ -61,8 +61,8 @@ Partial Public Class MsiNetworkInstaller
             ' Any status that contains "Connected" anywhere counts as connected, and the match is
             ' case-sensitive. Every other text, including an empty string, is treated as a failed
             ' connection and shown in the row and in a balloon. status must not be Nothing, or the
-            ' ToString call throws.
-            If status.ToString.Contains("Connected") Then
+            ' Contains call throws.
+            If status.Contains("Connected") Then
                 'Write if connected
                 Invoke(New MethodInvoker(Sub() lvs = lvi.SubItems.Add("Connected")))
 
@@ -164,13 +164,13 @@ Partial Public Class MsiNetworkInstaller
                 ' Error" goes in the connect column, "Failed" goes where the action name would be, and
                 ' the status text goes in the result column.
                 Invoke(New MethodInvoker(Sub() lvs = lvi.SubItems.Add("Failed")))
-                Invoke(New MethodInvoker(Sub() lvs = lvi.SubItems.Add(status.ToString & "")))
+                Invoke(New MethodInvoker(Sub() lvs = lvi.SubItems.Add(status)))
                 Invoke(New MethodInvoker(Sub() lvi.ForeColor = Color.Red))
 
                 Invoke(New MethodInvoker(Sub()
                     NotifyIcon1.BalloonTipTitle = "MSI Network Installer Joiner"
                     ' e.Argument is typed Object, so & converts it to its string form at run time.
-                    NotifyIcon1.BalloonTipText = "An error occured while connecting to " & e.Argument & " " & status.ToString
+                    NotifyIcon1.BalloonTipText = "An error occured while connecting to " & e.Argument & " " & status
                     NotifyIcon1.BalloonTipIcon = ToolTipIcon.Warning
                     ' The connect-failure balloon uses the same title as action failures. Only the text
                     ' and the timeout differ, so both kinds of failure can be told apart by their text
