@@ -55,13 +55,13 @@ Public Class Loadfromfile
                                           Optional ByRef ErrInfo As String = "") _
                                            As Boolean
         Dim bAns As Boolean = False
-        Dim objReader As StreamWriter
+        Dim objWriter As StreamWriter
         Try
             ' Creates the file or overwrites an existing one, writing UTF-8 without a byte order
             ' mark. A missing folder makes this throw, and the function returns False.
-            objReader = New StreamWriter(FullPath)
-            objReader.Write(strData)
-            objReader.Close()
+            objWriter = New StreamWriter(FullPath)
+            objWriter.Write(strData)
+            objWriter.Close()
             bAns = True
             Return bAns
         Catch Ex As Exception

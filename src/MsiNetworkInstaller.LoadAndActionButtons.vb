@@ -31,9 +31,9 @@ Partial Public Class MsiNetworkInstaller
 
             addUninstallComputersButton2.Enabled = False
             UninstallButton3.Enabled = False
-            Text = "Msi Network Installer Uninstaller @ www.Garretra.se  Version " & Mid(ProductVersion.ToString, 1, 3)
-            infoLabel5.Text = Mid(ProductVersion.ToString, 1, 3)
-            infoLabel55.Text = Mid(ProductVersion.ToString, 1, 3)
+            Text = "Msi Network Installer Uninstaller @ www.Garretra.se  Version " & Mid(ProductVersion, 1, 3)
+            infoLabel5.Text = Mid(ProductVersion, 1, 3)
+            infoLabel55.Text = Mid(ProductVersion, 1, 3)
 
             ' A matching code enables the save and load buttons and sets the count combos to "40".
             ' Otherwise the buttons are disabled and the combos are set to "05". The strings must
